@@ -1,5 +1,4 @@
 Imports SWSecure
-Imports BRIVIVIA.Reports
 Imports Microsoft.Reporting.WinForms
 
 
@@ -10,7 +9,7 @@ Imports Microsoft.Reporting.WinForms
 Public Class RackPositionsForm
     Private ctx As SecurityContext
     Private o As VLY_RACK_POSITIONS_VO2
-    Private ServiceReports As IServiceReports = New BRIVIVIA.Reports.ServiceReports
+    Private ServiceReports As IServiceReports = New ServiceReports
     Private State As String
 
     Private oOwner As TMT_OWNERS

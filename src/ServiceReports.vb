@@ -74,7 +74,7 @@ Public Class ServiceReports
         Try
             Using Context As New ContextReports
                 Dim VinInventoryItemsDao As New VinInventoryItemsDao(Context)
-                Return VinInventoryItemsDao.CountGetList(OwnerId, DepotId, Sku, Sku2, Description, Ean13, SlotClassification, Skip, Take)
+                Return VinInventoryItemsDao.CountGetList(OwnerId, DepotId, Sku, Sku2, Description, SlotClassification, Skip, Take)
             End Using
         Catch ex As Exception
             Throw ex
@@ -203,7 +203,7 @@ Public Class ServiceReports
     ''' </summary>
     Public Function TmtItemsGetByFilter(ByVal OwnerId As Long, ByVal Skip As Long, ByVal Take As Long, _
     ByVal SortExpression As String, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, _
-Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = Nothing, Optional ByVal Price As Decimal = Nothing, Optional ByVal Deleted As String = Nothing, Optional ByVal Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1)
+Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = Nothing, Optional ByVal Price As Decimal = Nothing, Optional ByVal Deleted As String = Nothing, Optional ByVal Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1) Implements IServiceReports.TmtItemsGetByFilter
         Try
             Using Context As New ContextReports
                 Dim TmtItemsDao As New TmtItemsDao(Context)
@@ -277,7 +277,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' <summary>
     ''' Both dates are required here, not Optional, so every call passes a concrete range.
     ''' </summary>
-    Public Function TinSummaryInsurancesGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal StartDate As Date, ByVal EndDate As Date) As List(Of TIN_SUMMARY_INSURANCES)
+    Public Function TinSummaryInsurancesGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal StartDate As Date, ByVal EndDate As Date) As List(Of TIN_SUMMARY_INSURANCES) Implements IServiceReports.TinSummaryInsurancesGetList
         Try
             Using Context As New ContextReports
                 Dim TinSummaryInsurancesDao As New TinSummaryInsurancesDao(Context)
@@ -302,7 +302,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
         End Try
     End Function
 
-    Public Function TlySectionsGetCList(ByVal DepotId As Long, Optional ByVal State As String = Nothing) As List(Of TLY_SECTIONS_VL)
+    Public Function TlySectionsGetCList(ByVal DepotId As Long, Optional ByVal State As String = Nothing) As List(Of TLY_SECTIONS_VL) Implements IServiceReports.TlySectionsGetCList
         Try
             Using Context As New ContextReports
                 Dim TlySectionsDao As New TlySectionsDao(Context)
@@ -316,7 +316,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' <summary>
     ''' SectionId defaults to 0 and State to Nothing when omitted.
     ''' </summary>
-    Public Function TlyLanesGetCList(Optional ByVal SectionId As Long = Nothing, Optional ByVal State As String = Nothing) As List(Of TLY_LANES_VL)
+    Public Function TlyLanesGetCList(Optional ByVal SectionId As Long = Nothing, Optional ByVal State As String = Nothing) As List(Of TLY_LANES_VL) Implements IServiceReports.TlyLanesGetCList
         Try
             Using Context As New ContextReports
                 Dim TlyLanesDao As New TlyLanesDao(Context)
@@ -327,7 +327,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
         End Try
     End Function
 
-    Public Function TlyRackPositionsGetPairOddColumns() As List(Of TLY_RACK_POSITIONS_COL_VL)
+    Public Function TlyRackPositionsGetPairOddColumns() As List(Of TLY_RACK_POSITIONS_COL_VL) Implements IServiceReports.TlyRackPositionsGetPairOddColumns
         Try
             Using Context As New ContextReports
                 Dim TlyRackPositionsDao As New TlyRackPositionsDao(Context)
@@ -342,7 +342,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' Only DepotId is required. Omitted, the Long filters are 0, the string filters Nothing, and
     ''' every state flag, AllState included, is False.
     ''' </summary>
-    Public Function VlyRackPositionsVo2GetByFilter(ByVal DepotId As Long, Optional ByVal OwnerId As Long = Nothing, Optional ByVal ItemId As Long = Nothing, Optional ByVal SectionId As Long = Nothing, Optional ByVal LaneId As Long = Nothing, Optional ByVal Column As Long = Nothing, Optional ByVal Height As Long = Nothing, Optional ByVal PairOdd As String = Nothing, Optional ByVal Depth As Long = Nothing, Optional ByVal LpnCode As String = Nothing, Optional ByVal Sku As String = Nothing, Optional ByVal Code As String = Nothing, Optional ByVal AllState As Boolean = Nothing, Optional ByVal DLState As Boolean = Nothing, Optional ByVal DOState As Boolean = Nothing, Optional ByVal RIState As Boolean = Nothing, Optional ByVal REState As Boolean = Nothing, Optional ByVal BLState As Boolean = Nothing) As List(Of VLY_RACK_POSITIONS_VO2)
+    Public Function VlyRackPositionsVo2GetByFilter(ByVal DepotId As Long, Optional ByVal OwnerId As Long = Nothing, Optional ByVal ItemId As Long = Nothing, Optional ByVal SectionId As Long = Nothing, Optional ByVal LaneId As Long = Nothing, Optional ByVal Column As Long = Nothing, Optional ByVal Height As Long = Nothing, Optional ByVal PairOdd As String = Nothing, Optional ByVal Depth As Long = Nothing, Optional ByVal LpnCode As String = Nothing, Optional ByVal Sku As String = Nothing, Optional ByVal Code As String = Nothing, Optional ByVal AllState As Boolean = Nothing, Optional ByVal DLState As Boolean = Nothing, Optional ByVal DOState As Boolean = Nothing, Optional ByVal RIState As Boolean = Nothing, Optional ByVal REState As Boolean = Nothing, Optional ByVal BLState As Boolean = Nothing) As List(Of VLY_RACK_POSITIONS_VO2) Implements IServiceReports.VlyRackPositionsVo2GetByFilter
         Try
             Using Context As New ContextReports
                 Dim TlyRackPositionsDao As New TlyRackPositionsDao(Context)
@@ -357,14 +357,14 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' Has no Try block, so exceptions leave the method directly, which matches the rethrow
     ''' elsewhere. The Using block still disposes the context on the way out.
     ''' </summary>
-    Public Function VlyRackPositionsVo2GetTotalByState(ByVal DepotId As Long, Optional ByVal OwnerId As Long = Nothing, Optional ByVal ItemId As Long = Nothing, Optional ByVal SectionId As Long = Nothing) As List(Of VLY_RACK_POSITIONS_VO3)
+    Public Function VlyRackPositionsVo2GetTotalByState(ByVal DepotId As Long, Optional ByVal OwnerId As Long = Nothing, Optional ByVal ItemId As Long = Nothing, Optional ByVal SectionId As Long = Nothing) As List(Of VLY_RACK_POSITIONS_VO3) Implements IServiceReports.VlyRackPositionsVo2GetTotalByState
         Using Context As New ContextReports
             Dim TlyRackPositionsDao As New TlyRackPositionsDao(Context)
             Return TlyRackPositionsDao.GetTotalByState(DepotId, OwnerId, ItemId, SectionId)
         End Using
     End Function
 
-    Public Function TlyLocationStatesGetCList() As List(Of TLY_LOCATION_STATES_VL)
+    Public Function TlyLocationStatesGetCList() As List(Of TLY_LOCATION_STATES_VL) Implements IServiceReports.TlyLocationStatesGetCList
         Try
             Using Context As New ContextReports
                 Dim TlyLocationStatesDao As New TlyLocationStatesDao(Context)
@@ -379,7 +379,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' State defaults to "I" here, while the other lookups default it to Nothing. Omitting State
     ''' therefore passes "I", not Nothing.
     ''' </summary>
-    Public Function TmtCitiesGetCList(Optional ByVal DepartmentId As Long = Nothing, Optional ByVal State As String = "I") As List(Of TMT_CITIES_VL)
+    Public Function TmtCitiesGetCList(Optional ByVal DepartmentId As Long = Nothing, Optional ByVal State As String = "I") As List(Of TMT_CITIES_VL) Implements IServiceReports.TmtCitiesGetCList
 
         Try
             Using Context As New ContextReports
@@ -395,7 +395,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' CurrentIndex and Range select the page to return. TmtCitiesGetCountByFind takes the same
     ''' five filters for the total, so both should be updated together.
     ''' </summary>
-    Public Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As List(Of TMT_CITIES_V01)
+    Public Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceReports.TmtCitiesFind
 
         Try
             Using Context As New ContextReports
@@ -410,7 +410,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' <summary>
     ''' Total for TmtCitiesFind. It takes the same filters without the paging arguments.
     ''' </summary>
-    Public Function TmtCitiesGetCountByFind(Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As Long
+    Public Function TmtCitiesGetCountByFind(Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As Long Implements IServiceReports.TmtCitiesGetCountByFind
         Try
             Using Context As New ContextReports
                 Dim TmtCitiesDao As New TmtCitiesDao(Context)
@@ -432,7 +432,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
         End Try
     End Function
 
-    Public Function TmtDepartmentsGetByCountry(ByVal CountryId As Long, Optional ByVal State As String = Nothing) As List(Of TMT_DEPARTMENTS_VL)
+    Public Function TmtDepartmentsGetByCountry(ByVal CountryId As Long, Optional ByVal State As String = Nothing) As List(Of TMT_DEPARTMENTS_VL) Implements IServiceReports.TmtDepartmentsGetByCountry
         Try
             Using Context As New ContextReports
                 Dim TmtDepartmentsDao As New TmtDepartmentsDao(Context)
@@ -444,7 +444,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
 
     End Function
 
-    Public Function TmtCountriesGetCList(Optional ByVal State As String = Nothing) As List(Of TMT_COUNTRIES_VL)
+    Public Function TmtCountriesGetCList(Optional ByVal State As String = Nothing) As List(Of TMT_COUNTRIES_VL) Implements IServiceReports.TmtCountriesGetCList
 
         Try
             Using Context As New ContextReports
@@ -463,7 +463,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     Public Function TmtCustomersGetByFilter(ByVal Skip As Long, _
     ByVal Take As Long, ByVal SortExpression As String, _
     Optional ByVal Name As String = Nothing, Optional ByVal Contact As String = Nothing, _
-    Optional ByVal Uid As String = Nothing, Optional ByVal State As String = Nothing) As List(Of VMT_CUSTOMERS_VO1)
+    Optional ByVal Uid As String = Nothing, Optional ByVal State As String = Nothing) As List(Of VMT_CUSTOMERS_VO1) Implements IServiceReports.TmtCustomersGetByFilter
         Try
             Using Context As New ContextReports
                 Dim TmtCustomersDao As New TmtCustomersDao(Context)
@@ -480,7 +480,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     ''' every match.
     ''' </summary>
     Public Function TmtCustomersGetCountByFilter(Optional ByVal Name As String = Nothing, _
-Optional ByVal Contact As String = Nothing, Optional ByVal Uid As String = Nothing, Optional ByVal State As String = Nothing) As Long
+Optional ByVal Contact As String = Nothing, Optional ByVal Uid As String = Nothing, Optional ByVal State As String = Nothing) As Long Implements IServiceReports.TmtCustomersGetCountByFilter
         Try
             Using Context As New ContextReports
                 Dim TmtCustomersDao As New TmtCustomersDao(Context)
@@ -509,7 +509,7 @@ Optional ByVal Contact As String = Nothing, Optional ByVal Uid As String = Nothi
     ''' Uses the same DAO as VobOutboundTasksVo2ByFilter through GetByFilter3. It adds ProcessId and
     ''' a date range controlled by FilterDate, which defaults to False.
     ''' </summary>
-    Public Function VobOutboundTasksVo3ByFilter(ByVal OwnerId As Long, ByVal DepotId As Long, Optional ByVal TaskId As Long = Nothing, Optional ByVal OutboundOrderId As Long = Nothing, Optional ByVal Purchase As String = Nothing, Optional ByVal PackinSlipId As Long = Nothing, Optional ByVal CustomerId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal ProcessId As Long = Nothing, Optional ByVal FilterDate As Boolean = Nothing, Optional ByVal DateBegin As Date = Nothing, Optional ByVal DateEnd As Date = Nothing) As List(Of VOB_OUTBOUND_TASKS_VO3)
+    Public Function VobOutboundTasksVo3ByFilter(ByVal OwnerId As Long, ByVal DepotId As Long, Optional ByVal TaskId As Long = Nothing, Optional ByVal OutboundOrderId As Long = Nothing, Optional ByVal Purchase As String = Nothing, Optional ByVal PackinSlipId As Long = Nothing, Optional ByVal CustomerId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal ProcessId As Long = Nothing, Optional ByVal FilterDate As Boolean = Nothing, Optional ByVal DateBegin As Date = Nothing, Optional ByVal DateEnd As Date = Nothing) As List(Of VOB_OUTBOUND_TASKS_VO3) Implements IServiceReports.VobOutboundTasksVo3ByFilter
         Try
             Using Context As New ContextReports
                 Dim VobOutboundTasksVo2Dao As New VobOutboundTasksVo2Dao(Context)
@@ -539,7 +539,7 @@ Optional ByVal Contact As String = Nothing, Optional ByVal Uid As String = Nothi
     ''' Every filter is optional. With no arguments, DepotId is 0 and the string filters are
     ''' Nothing.
     ''' </summary>
-    Public Function TmtOwnersFind(Optional ByVal DepotId As Long = Nothing, Optional ByVal Uid As String = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal State As String = Nothing) As List(Of TMT_OWNERS)
+    Public Function TmtOwnersFind(Optional ByVal DepotId As Long = Nothing, Optional ByVal Uid As String = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal State As String = Nothing) As List(Of TMT_OWNERS) Implements IServiceReports.TmtOwnersFind
         Try
             Using Context As New ContextReports
                 Dim TmtOwnersDao As New TmtOwnersDao(Context)
@@ -576,7 +576,7 @@ Optional ByVal Contact As String = Nothing, Optional ByVal Uid As String = Nothi
         End Try
     End Function
 
-    Public Function TlyStateTypes() As List(Of TLY_STATE_TYPES_VL)
+    Public Function TlyStateTypes() As List(Of TLY_STATE_TYPES_VL) Implements IServiceReports.TlyStateTypes
         Try
             Using Context As New ContextReports
                 Dim TmtStatesDao As New TmtStatesDao(Context)
@@ -671,7 +671,7 @@ Optional ByVal Contact As String = Nothing, Optional ByVal Uid As String = Nothi
     ''' uses the same DAO as TinSummaryInsurancesGetList but calls GetListByQuery instead of
     ''' GetList.
     ''' </summary>
-    Public Function TinInsurancesGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal StartDate As Date, ByVal EndDate As Date)
+    Public Function TinInsurancesGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal StartDate As Date, ByVal EndDate As Date) Implements IServiceReports.TinInsurancesGetList
         Try
             Using Context As New ContextReports
                 Dim TinSummaryInsurancesDao As New TinSummaryInsurancesDao(Context)

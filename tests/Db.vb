@@ -1,0 +1,35 @@
+Imports System.Configuration
+Imports System.Data.Entity.Core.EntityClient
+Imports MySql.Data.MySqlClient
+
+''' <summary>
+''' Rows made for a test, written straight to the stand-in named by the program's connection string.
+''' </summary>
+Public Module Db
+
+    ''' <summary>
+    ''' Runs Sql with Values bound to @p0, @p1, ...
+    ''' </summary>
+    Public Sub Exec(Sql As String, ParamArray Values As Object())
+        Dim cs = New EntityConnectionStringBuilder(ConfigurationManager.ConnectionStrings("ContextReports").ConnectionString).ProviderConnectionString
+        Using cn As New MySqlConnection(cs), cmd As New MySqlCommand(Sql, cn)
+            For i = 0 To Values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, If(Values(i), DBNull.Value))
+            Next
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Replaces the rows of Table whose Key column holds KeyValue by Rows, each an Object() in the
+    ''' order of Columns.
+    ''' </summary>
+    Public Sub Rows(Table As String, Key As String, KeyValue As Object, Columns As String, ParamArray Values As Object()())
+        Exec("DELETE FROM " & Table & " WHERE " & Key & " = @p0", KeyValue)
+        For Each Row In Values
+            Exec("INSERT INTO " & Table & " (" & Columns & ") VALUES (" & String.Join(", ", Row.Select(Function(v, i) "@p" & i)) & ")", Row)
+        Next
+    End Sub
+
+End Module
