@@ -88,15 +88,15 @@ Public Class InventoryItemsForm
             End Using
 
             Dim pSku As String = CStr(IIf(TxtSku.Text = "", Nothing, TxtSku.Text)) 'Nothing, String
-            Dim pSku2 As String = CStr(IIf(TxtSku.Text = "", Nothing, TxtSku.Text)) 'Nothing, String
-            Dim pDescription As String = CStr(IIf(TxtSku.Text = "", Nothing, TxtSku.Text)) 'Nothing, String
-            Dim pClassification As String = CStr(IIf(TxtSku.Text = "", Nothing, TxtSku.Text)) 'Nothing, String
+            Dim pSku2 As String = CStr(IIf(TxtSku2.Text = "", Nothing, TxtSku2.Text)) 'Nothing, String
+            Dim pDescription As String = CStr(IIf(TxtDescription.Text = "", Nothing, TxtDescription.Text)) 'Nothing, String
+            Dim pClassification As String = CStr(IIf(TxtClassification.Text = "", Nothing, TxtClassification.Text)) 'Nothing, String
 
             'Preparing Data for Report Elements
             '------------------------------------------------------------
             Dim lVinInventoryItems As List(Of VIN_INVENTORY_ITEMS_VO1) = ServiceReports.VinInventoryItemsGetList(
-                ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtSku.Text, TxtSku2.Text, TxtDescription.Text,
-                TxtClassification.Text, 0, 0, Nothing)
+                ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, pSku, pSku2, pDescription,
+                pClassification, 0, 0, Nothing)
 
             'Clear the report data sources 
             ReportViewer1.LocalReport.DataSources.Clear()

@@ -24,12 +24,17 @@ Public Class TlyRackPositionsDao
     End Function
 
     ''' <summary>
-    ''' An id or number of 0, or a Nothing text, drops that filter. LpnCode, Sku and Code match any
+    ''' An id or number of 0, or a Nothing or blank text, drops that filter. LpnCode, Sku and Code match any
     ''' part of the position's LPN list, SKU list and code. AllState takes every state; otherwise
     ''' only the states whose flag is set, so with no flag set no rows come back.
     ''' </summary>
     Public Function GetByFilter(DepotId As Long, Optional OwnerId As Long = 0, Optional ItemId As Long = 0, Optional SectionId As Long = 0, Optional LaneId As Long = 0, Optional Column As Long = 0, Optional Height As Long = 0, Optional PairOdd As String = Nothing, Optional Depth As Long = 0, Optional LpnCode As String = Nothing, Optional Sku As String = Nothing, Optional Code As String = Nothing, Optional AllState As Boolean = False, Optional DLState As Boolean = False, Optional DOState As Boolean = False, Optional RIState As Boolean = False, Optional REState As Boolean = False, Optional BLState As Boolean = False) As List(Of VLY_RACK_POSITIONS_VO2)
         Try
+            ' A blank box sends "": no filter, as Nothing.
+            If PairOdd = "" Then PairOdd = Nothing
+            If LpnCode = "" Then LpnCode = Nothing
+            If Sku = "" Then Sku = Nothing
+            If Code = "" Then Code = Nothing
             Dim query = From l In Context.VLY_RACK_POSITIONS_VO2
                         Where l.RCP_DEPOT_ID = DepotId AndAlso (l.RCP_OWNER_ID = OwnerId Or OwnerId = 0) AndAlso (l.RCP_ITEM_ID = ItemId Or ItemId = 0) _
                         AndAlso (l.SEC_ID = SectionId Or SectionId = 0) AndAlso (l.LAN_ID = LaneId Or LaneId = 0) _

@@ -10,10 +10,15 @@ Public Class TmtCustomersDao
     End Sub
 
     ''' <summary>
-    ''' Name, Contact and Uid match any part of the value, ignoring case; State must match. A
+    ''' Name, Contact and Uid match any part of the value, ignoring case; State must match. A blank or
     ''' Nothing argument drops its filter.
     ''' </summary>
     Private Function Query(Name As String, Contact As String, Uid As String, State As String) As IQueryable(Of VMT_CUSTOMERS_VO1)
+        ' A blank box sends "": no filter, as Nothing.
+        If Name = "" Then Name = Nothing
+        If Contact = "" Then Contact = Nothing
+        If Uid = "" Then Uid = Nothing
+        If State = "" Then State = Nothing
         Return From c In Context.VMT_CUSTOMERS_VO1
                Where (c.CST_NAME.ToLower().Contains(Name.ToLower()) Or Name Is Nothing) AndAlso (c.CST_CONTACT.ToLower().Contains(Contact.ToLower()) Or Contact Is Nothing) _
                AndAlso (c.CST_UID.ToLower().Contains(Uid.ToLower()) Or Uid Is Nothing) AndAlso (c.CST_STATE = State Or State Is Nothing)

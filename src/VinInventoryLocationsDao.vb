@@ -10,13 +10,23 @@ Public Class VinInventoryLocationsDao
     End Sub
 
     ''' <summary>
-    ''' A Nothing text or a 0 number drops that filter. Description and Location match any part of
+    ''' A Nothing or blank text, or a 0 number, drops that filter. Description and Location match any part of
     ''' the value; the other texts must match. PairOdd "P" keeps even rack columns and "I" odd ones.
     ''' RackPositionOwnerId and RackPositonItemId are the owner and item a rack position is kept
     ''' for.
     ''' </summary>
     Public Function GetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, SlotClassification As String, Lpn As String, Location As String, SectionId As Long, LaneId As Long, RackPositionCode As String, Column As Long, Height As Long, PairOdd As String, Depth As Long, State As String, RackPositionOwnerId As Long, RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
         Try
+            ' A blank box sends "": no filter, as Nothing.
+            If Sku = "" Then Sku = Nothing
+            If Sku2 = "" Then Sku2 = Nothing
+            If Description = "" Then Description = Nothing
+            If SlotClassification = "" Then SlotClassification = Nothing
+            If Lpn = "" Then Lpn = Nothing
+            If Location = "" Then Location = Nothing
+            If RackPositionCode = "" Then RackPositionCode = Nothing
+            If PairOdd = "" Then PairOdd = Nothing
+            If State = "" Then State = Nothing
             Dim CurrentEntries = From l In Context.VIN_INVENTORY_LOCATIONS_VO1
                                  Where l.LPN_OWNER_ID = OwnerId And l.LPN_DEPOT_ID = DepotId And
                                  (l.MAI_SKU = Sku Or Sku Is Nothing) And

@@ -1,7 +1,8 @@
 ' Part of the Oracle stand-in (stubs/), registered in App.config: the given SQL binds parameters
 ' Oracle style (:NAME), but MySql.Data only knows @NAME. Before each command runs, this turns
 ' :NAME into @NAME for each parameter the command carries, whole names only (:OBO_ORDER leaves
-' :OBO_ORDERX alone); a parameter named ":NAME" is renamed NAME.
+' :OBO_ORDERX alone); a parameter named ":NAME" is renamed NAME. It also turns the provider's
+' modulo "(a % b)", which MariaDB's Oracle mode does not read, into Oracle's MOD(a, b).
 Imports System.Data.Common
 Imports System.Data.Entity.Infrastructure.Interception
 Imports System.Text.RegularExpressions
@@ -13,7 +14,8 @@ Namespace Global.Stubs
 
         Private Shared Sub Rebind(command As DbCommand)
             Dim sql = command.CommandText
-            If sql Is Nothing OrElse sql.IndexOf(":"c) < 0 Then Return
+            If sql Is Nothing Then Return
+            sql = Regex.Replace(sql, "\(([^()%']+) % ([^()%']+)\)", "MOD($1, $2)")
             For Each p As DbParameter In command.Parameters
                 Dim name = p.ParameterName.TrimStart(":"c, "@"c)
                 If name = "" Then Continue For

@@ -9,7 +9,7 @@
 --   Both functions return BIGINT, so TRUNC(a) - TRUNC(b) reaches .NET as Int64 (Long).
 -- The parameters are text: MariaDB hands a DATE or DATETIME over as 'YYYY-MM-DD[ hh:mm:ss]' and
 -- a number as its digits. Created in sql_mode '' (ORACLE mode wants PL/SQL syntax); callers run
--- under ORACLE,EMPTY_STRING_IS_NULL.
+-- under ORACLE.
 SET sql_mode = '';
 
 DROP FUNCTION IF EXISTS TRUNC;

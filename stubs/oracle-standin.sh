@@ -40,7 +40,7 @@ if ! running; then
         --pid-file="$BASE/mariadbd.pid" --log-error="$BASE/mariadbd.log" \
         --skip-networking=0 --bind-address=127.0.0.1 --port=$PORT --skip-name-resolve \
         --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci \
-        --old-mode=NO_NULL_COLLATION_IDS --sql-mode=ORACLE,EMPTY_STRING_IS_NULL \
+        --old-mode=NO_NULL_COLLATION_IDS --sql-mode=ORACLE \
         >/dev/null 2>&1 &
     for i in $(seq 1 60); do
         running && break

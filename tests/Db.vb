@@ -22,12 +22,12 @@ Public Module Db
     End Sub
 
     ''' <summary>
-    ''' Replaces the rows of Table whose Key column holds KeyValue by Rows, each an Object() in the
-    ''' order of Columns.
+    ''' Writes Values into Table, each an Object() in the order of Columns, after deleting the row
+    ''' that holds the same value in the first column.
     ''' </summary>
-    Public Sub Rows(Table As String, Key As String, KeyValue As Object, Columns As String, ParamArray Values As Object()())
-        Exec("DELETE FROM " & Table & " WHERE " & Key & " = @p0", KeyValue)
+    Public Sub Rows(Table As String, Columns As String, ParamArray Values As Object()())
         For Each Row In Values
+            Exec("DELETE FROM " & Table & " WHERE " & Columns.Split(","c)(0) & " = @p0", Row(0))
             Exec("INSERT INTO " & Table & " (" & Columns & ") VALUES (" & String.Join(", ", Row.Select(Function(v, i) "@p" & i)) & ")", Row)
         Next
     End Sub

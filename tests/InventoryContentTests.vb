@@ -8,25 +8,25 @@ Public Class InventoryContentTests
     Private ReadOnly Created As Date = New Date(Date.Today.Year, Date.Today.Month, 1).AddDays(-3).AddHours(15)
 
     Public Sub New()
-        Db.Rows("TLY_LANES", "LAN_ID", 902, "LAN_ID, LAN_SECTION_ID, LAN_CODE, LAN_DESCRIPTION, LAN_STATE", New Object() {902, 902, "Z9", "PASILLO Z9", "A"})
-        Db.Rows("TLY_RACK_POSITIONS", "RCP_LANE_ID", 902, "RCP_ID, RCP_LANE_ID, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH",
-                New Object() {9021, 902, 3, 2, 1}, New Object() {9022, 902, 4, 1, 2})
-        Db.Rows("TMT_ITEMS", "MAI_OWNER_ID", 902, "MAI_ID, MAI_OWNER_ID, MAI_SKU, MAI_DESCRIPTION, MAI_PACKAGING, MAI_UOM_SC_ID, MAI_PRICE",
-                New Object() {9021, 902, "SKU-P", "CON PRECIO", 6, 2, 2.5D}, New Object() {9022, 902, "SKU-N", "SIN PRECIO", 6, Nothing, Nothing})
-        Db.Rows("TIN_LPNS", "LPN_OWNER_ID", 902, "LPN_ID, LPN_OWNER_ID, LPN_DEPOT_ID, LPN_CODE, LPN_STATE, LPN_LOCATION_TYPE, LPN_LOCATION_ID",
-                New Object() {9021, 902, 902, "LPN-D1", "AL", "U", 9021}, New Object() {9022, 902, 902, "LPN-D2", "AL", "U", 9022})
-        Db.Rows("TIN_LPNITEMS", "LPI_LPN_ID", 9021, "LPI_ID, LPI_LPN_ID, LPI_ITEM_ID, LPI_UOM_ID, LPI_LOT, LPI_CREATED_ON, LPI_DELETED", New Object() {9021, 9021, 9021, 1, "L1", Created, "N"})
-        Db.Rows("TIN_LPNITEMS", "LPI_LPN_ID", 9022, "LPI_ID, LPI_LPN_ID, LPI_ITEM_ID, LPI_UOM_ID, LPI_LOT, LPI_CREATED_ON, LPI_DELETED", New Object() {9022, 9022, 9022, 1, "L2", Created, "N"})
+        Db.Rows("TLY_LANES", "LAN_ID, LAN_SECTION_ID, LAN_CODE, LAN_DESCRIPTION, LAN_STATE", {902, 902, "Z9", "PASILLO Z9", "A"})
+        Db.Rows("TLY_RACK_POSITIONS", "RCP_ID, RCP_LANE_ID, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH",
+                {9021, 902, 3, 2, 1}, {9022, 902, 4, 1, 2})
+        Db.Rows("TMT_ITEMS", "MAI_ID, MAI_OWNER_ID, MAI_SKU, MAI_DESCRIPTION, MAI_PACKAGING, MAI_UOM_SC_ID, MAI_PRICE",
+                {9021, 902, "SKU-P", "CON PRECIO", 6, 2, 2.5D}, {9022, 902, "SKU-N", "SIN PRECIO", 6, Nothing, Nothing})
+        Db.Rows("TIN_LPNS", "LPN_ID, LPN_OWNER_ID, LPN_DEPOT_ID, LPN_CODE, LPN_STATE, LPN_LOCATION_TYPE, LPN_LOCATION_ID",
+                {9021, 902, 902, "LPN-D1", "AL", "U", 9021}, {9022, 902, 902, "LPN-D2", "AL", "U", 9022})
+        Db.Rows("TIN_LPNITEMS", "LPI_ID, LPI_LPN_ID, LPI_ITEM_ID, LPI_UOM_ID, LPI_LOT, LPI_CREATED_ON, LPI_DELETED",
+                {9021, 9021, 9021, 1, "L1", Created, "N"}, {9022, 9022, 9022, 1, "L2", Created, "N"})
         ' LPN-D2 is emptied after the process date, so on that date it still holds 24.
-        Db.Rows("TIN_TRACKING_LPNS", "TRL_OWNER_ID", 902, "TRL_ID, TRL_LPN_ID, TRL_LPNITEM_ID, TRL_OWNER_ID, TRL_DEPOT_ID, TRL_DATE_TRACKING, TRL_QTY",
-                New Object() {9021, 9021, 9021, 902, 902, Created, 24}, New Object() {9022, 9022, 9022, 902, 902, Created, 24},
-                New Object() {9023, 9022, 9022, 902, 902, Date.Today.AddHours(9), -24})
-        Db.Rows("VOB_PACKING_VO1", "OBO_OWNER_ID", 902, "CSE_ID, CSE_DELETED, OBO_OWNER_ID, OBO_DEPOT_ID, OBO_ID, OBO_ORDER, OBO_PURCHASE_ORDER, OBO_INTERFACE_DATE, LPN_CODE, MAI_SKU, TPS_ID, LPN_CLOSING_DATE",
-                New Object() {9021, "N", 902, 902, 1, "PED-1", "OC-1", Created, "CJ-A", "SKU-P", 1, Created},
-                New Object() {9022, "N", 902, 902, 1, "PED-1", "OC-1", Created, "CJ-A", "SKU-N", 1, Created},
-                New Object() {9023, "N", 902, 902, 1, "PED-1", "OC-1", Created, "CJ-B", "SKU-P", 1, Created.AddDays(-40)},
-                New Object() {9024, "N", 902, 902, 2, "PED-2", "OC-2", Created, "CJ-C", "SKU-P", 2, Created},
-                New Object() {9025, "S", 902, 902, 2, "PED-2", "OC-2", Created, "CJ-D", "SKU-P", 2, Created})
+        Db.Rows("TIN_TRACKING_LPNS", "TRL_ID, TRL_LPN_ID, TRL_LPNITEM_ID, TRL_OWNER_ID, TRL_DEPOT_ID, TRL_DATE_TRACKING, TRL_QTY",
+                {9021, 9021, 9021, 902, 902, Created, 24}, {9022, 9022, 9022, 902, 902, Created, 24},
+                {9023, 9022, 9022, 902, 902, Date.Today.AddHours(9), -24})
+        Db.Rows("VOB_PACKING_VO1", "CSE_ID, CSE_DELETED, OBO_OWNER_ID, OBO_DEPOT_ID, OBO_ID, OBO_ORDER, OBO_PURCHASE_ORDER, OBO_INTERFACE_DATE, LPN_CODE, MAI_SKU, TPS_ID, LPN_CLOSING_DATE",
+                {9021, "N", 902, 902, 1, "PED-1", "OC-1", Created, "CJ-A", "SKU-P", 1, Created},
+                {9022, "N", 902, 902, 1, "PED-1", "OC-1", Created, "CJ-A", "SKU-N", 1, Created},
+                {9023, "N", 902, 902, 1, "PED-1", "OC-1", Created, "CJ-B", "SKU-P", 1, Created.AddDays(-40)},
+                {9024, "N", 902, 902, 2, "PED-2", "OC-2", Created, "CJ-C", "SKU-P", 2, Created},
+                {9025, "S", 902, 902, 2, "PED-2", "OC-2", Created, "CJ-D", "SKU-P", 2, Created})
     End Sub
 
     <Fact>
