@@ -266,6 +266,8 @@ Public Class FindTmtCitiesForm
 
         End If
 
+        ' The user is told which of the three is inactive.
+        If Not pass Then CCLUtilidades.ShowAlert(info)
         Return pass
     End Function
     ''' <summary>

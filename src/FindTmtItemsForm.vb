@@ -82,7 +82,7 @@ Public Class FindTmtItemsForm
 
             DataGridView1.DataSource = Me.ServiceReports.TmtItemsGetByFilter(Owner.OWN_ID, CurrentIndex, Range, Command, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
 
-            EstimatedRowCount = Me.ServiceReports.TmtItemsGetCountByFilter(ctx.Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
+            EstimatedRowCount = Me.ServiceReports.TmtItemsGetCountByFilter(Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
             Using rm As New Resources.ResXResourceSet(My.Resources.langFile)
                 ' This shows the row count of the current page only. The total is in
                 ' EstimatedRowCount.
@@ -141,7 +141,7 @@ Public Class FindTmtItemsForm
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ItemTypes = Me.ServiceReports.TmtItemTypesGetCList(ctx.Owner.OWN_ID, Nothing)
+            ItemTypes = Me.ServiceReports.TmtItemTypesGetCList(Owner.OWN_ID, Nothing)
         Catch ex As Exception
             'Continue
         End Try

@@ -17,14 +17,14 @@ Public Module ReportRows
                 {9031, 903, 903, "A-01", "X1", "Arroz blanco", "A", 10, 2, 8}, {9032, 903, 903, "B-02", "X2", "Azúcar", "B", 5, 0, 5},
                 {9033, 903, 903, "C-03", "X3", "Arroz integral", "A", 7, 0, 7}, {9034, 903, 904, "A-01", "X1", "Arroz blanco", "A", 1, 0, 1})
         Db.Rows("VIN_INVENTORY_LOCATIONS_VO1", "LPI_ID, LPN_OWNER_ID, LPN_DEPOT_ID, MAI_ID, MAI_SKU, MAI_DESCRIPTION, LPN_CODE, LPN_LOCATION, SEC_ID, LAN_ID, RCP_CODE, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH, RCP_STATE, RCP_OWNER_ID, RCP_ITEM_ID, LPI_QTY, LPI_QTY_BOOKING, LPI_QTY_LPN_BOOKING, LPI_QTY_ITEM_BOOKING, LPI_QTY_AVAILABLE",
-                {9031, 903, 903, 9031, "A-01", "Arroz blanco", "L1", "R1-1-1", 9031, 9031, "R1-1-1", 1, 1, 1, "DO", 903, 9031, 4, 0, 0, 0, 4},
+                {9031, 903, 903, 9031, "A-01", "Arroz blanco", "L1", "R1-1-1", 9031, 9031, "R1-1-1", 1, 1, 1, "DO", 2, 3, 4, 0, 0, 0, 4},
                 {9032, 903, 903, 9031, "A-01", "Arroz blanco", "L2", "R1-2-1", 9031, 9032, "R1-2-1", 2, 1, 1, "RE", 0, 0, 6, 0, 0, 0, 6},
                 {9033, 903, 903, 9032, "B-02", "Azúcar", "L3", "MUELLE", 0, 0, Nothing, 0, 0, 0, Nothing, 0, 0, 5, 0, 0, 0, 5})
         Db.Rows("VLY_RACK_POSITIONS_VO2", "RCP_ID, RCP_DEPOT_ID, RCP_OWNER_ID, RCP_ITEM_ID, SEC_ID, LAN_ID, RCP_CODE, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH, RCP_STATE, RLS_NAME, QTY_LPNS, LPNS, QTY_SKUS, SKUS, QTY_LPNITEM",
-                {9031, 903, 903, 9031, 9031, 9031, "R1-1-1", 1, 1, 1, "DO", "OCUPADA", 1, "L1", 1, "A-01", 4},
+                {9031, 903, 2, 3, 9031, 9031, "R1-1-1", 1, 1, 1, "DO", "OCUPADA", 1, "L1", 1, "A-01", 4},
                 {9032, 903, 0, 0, 9031, 9032, "R1-2-1", 2, 1, 1, "RE", "RESERVADA", 1, "L2", 1, "A-01", 6},
                 {9033, 903, 0, 0, 9032, 9033, "R2-3-1", 3, 1, 1, "DL", "LIBRE", 0, Nothing, 0, Nothing, 0},
-                {9034, 903, 903, 0, 9031, 9031, "R1-4-2", 4, 2, 1, "DL", "LIBRE", 0, Nothing, 0, Nothing, 0})
+                {9034, 903, 2, 0, 9031, 9031, "R1-4-2", 4, 2, 1, "DL", "LIBRE", 0, Nothing, 0, Nothing, 0})
         Db.Rows("TLY_SECTIONS", "SEC_ID, SEC_DEPOT_ID, SEC_DESCRIPTION, SEC_STATE", {9031, 903, "SECCIÓN 1", "A"}, {9032, 903, "SECCIÓN 2", "A"})
         Db.Rows("TLY_LANES", "LAN_ID, LAN_SECTION_ID, LAN_CODE, LAN_DESCRIPTION, LAN_STATE", {9031, 9031, "R1", "PASILLO 1", "A"}, {9032, 9031, "R2", "PASILLO 2", "A"})
         Db.Rows("TMT_COUNTRIES", "COU_ID, COU_NAME, COU_STATE", {903, "PAÍS 903", "A"})

@@ -79,7 +79,7 @@ Public Class ServiceReportsTests
         Assert.Equal({"L2"}, codes(9031, 0, "P", "", 0, ""))
         Assert.Equal({"L1"}, codes(9031, 0, "I", "", 0, ""))
         Assert.Equal({"L2"}, codes(0, 9032, "", "", 0, ""))
-        Assert.Equal({"L1"}, codes(0, 0, "", "DO", 903, ""))
+        Assert.Equal({"L1"}, codes(0, 0, "", "DO", 2, ""))
         Assert.Equal({"L3"}, codes(0, 0, "", "", 0, "muelle"))
         Assert.Equal({"L1", "L2"}, Service.VinInventoryLocationsGetListBySkuId(903, 903, 9031).Select(Function(l) l.LPN_CODE))
     End Sub
@@ -101,7 +101,7 @@ Public Class ServiceReportsTests
         Dim totals = Function(owner As Long, section As Long) Service.VlyRackPositionsVo2GetTotalByState(903, owner, 0, section).Select(Function(t) t.RCP_STATE & "=" & t.QTY_RACK_POSITIONS)
         Assert.Equal({"DL=2", "DO=1", "RE=1"}, totals(0, 0))
         Assert.Equal({"DL=1", "DO=1", "RE=1"}, totals(0, 9031))
-        Assert.Equal({"DL=1", "DO=1"}, totals(903, 0))
+        Assert.Equal({"DL=1", "DO=1"}, totals(2, 0))
     End Sub
 
     <Fact>
