@@ -132,6 +132,8 @@ Public Class FindTmtCitiesForm
             DataGridView1.DataSource = ServiceReports.TmtCitiesFind(CurrentIndex, Range,
                                                             CmbCountry.SelectedValue, CmbDepartment.SelectedValue,
                                                             CmbCity.SelectedValue, TxtName.Text, Util.StateMaintenance.I.ToString())
+            ' Rebinding may rebuild the columns (it does under Mono), so they are styled again.
+            ApplyCustomStyleDG1()
             ' Takes the same filters as the page query above. Both argument lists must stay in
             ' step or the navigator bounds will not match the rows.
             EstimatedRowCount = ServiceReports.TmtCitiesGetCountByFind(CmbCountry.SelectedValue,

@@ -81,6 +81,8 @@ Public Class FindTmtItemsForm
             End If
 
             DataGridView1.DataSource = Me.ServiceReports.TmtItemsGetByFilter(Owner.OWN_ID, CurrentIndex, Range, Command, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
+            ' Rebinding may rebuild the columns (it does under Mono), so they are styled again.
+            ApplyCustomStyleDG1()
 
             EstimatedRowCount = Me.ServiceReports.TmtItemsGetCountByFilter(Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
             Using rm As New Resources.ResXResourceSet(My.Resources.langFile)

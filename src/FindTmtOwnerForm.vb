@@ -47,6 +47,8 @@ Public Class FindTmtOwnerForm
     ''' </summary>
     Private Sub Search()
         DataGridView1.DataSource = ServiceReports.TmtOwnersFind(ctx.Depot.DPT_ID, TxtUid.Text, TxtName.Text, Nothing)
+        ' Rebinding may rebuild the columns (it does under Mono), so they are styled again.
+        ApplyCustomStyleDG1()
         Using rm As New ResXResourceSet(My.Resources.langFile)
             TlsDgvCount.Text = rm.GetString("AppRowCountLbl") & DataGridView1.RowCount
         End Using

@@ -77,6 +77,8 @@ Public Class TmtCustomersFindForm
             ' navigator buttons.
             DataGridView1.DataSource = ServiceReports.TmtCustomersGetByFilter(CurrentIndex, Range, sort, _
                                                                               TxtName.Text, TxtContact.Text, TxtUid.Text, CmbState.SelectedValue)
+            ' Rebinding may rebuild the columns (it does under Mono), so they are styled again.
+            ApplyCustomStyleDG1()
             EstimatedRowCount = ServiceReports.TmtCustomersGetCountByFilter(TxtName.Text, TxtContact.Text, TxtUid.Text, CmbState.SelectedValue)
 
             Using rm As New ResXResourceSet(My.Resources.langFile)
