@@ -76,33 +76,18 @@ Public Class MainForm
         Return ctx
     End Function
 
-    Private Sub BtnInventoryItems_Click(sender As Object, e As EventArgs) Handles BtnInventoryItems.Click
-        Dim frm As New InventoryItemsForm(NewContext())
-        frm.Show()
-    End Sub
-
-    Private Sub BtnInventoryLocations_Click(sender As Object, e As EventArgs) Handles BtnInventoryLocations.Click
-        Dim frm As New InventoryLocationsForm(NewContext())
-        frm.Show()
-    End Sub
-
-    Private Sub BtnRackPositions_Click(sender As Object, e As EventArgs) Handles BtnRackPositions.Click
-        Dim frm As New RackPositionsForm(NewContext())
-        frm.Show()
-    End Sub
-
-    Private Sub BtnOutboundTasks_Click(sender As Object, e As EventArgs) Handles BtnOutboundTasks.Click
-        Dim frm As New OutboundTasksForm(NewContext())
-        frm.Show()
-    End Sub
-
-    Private Sub BtnInsurances_Click(sender As Object, e As EventArgs) Handles BtnInsurances.Click
-        Dim frm As New InsurancesForm(NewContext())
-        frm.Show()
-    End Sub
-
-    Private Sub BtnSummaryInsurances_Click(sender As Object, e As EventArgs) Handles BtnSummaryInsurances.Click
-        Dim frm As New SummaryInsurancesForm(NewContext())
+    Private Sub BtnScreen_Click(sender As Object, e As EventArgs) Handles BtnInventoryItems.Click, BtnInventoryLocations.Click, BtnRackPositions.Click,
+                                                                        BtnOutboundTasks.Click, BtnInsurances.Click, BtnSummaryInsurances.Click
+        Dim ctx As SecurityContext = NewContext()
+        Dim frm As Form
+        Select Case True
+            Case sender Is BtnInventoryItems : frm = New InventoryItemsForm(ctx)
+            Case sender Is BtnInventoryLocations : frm = New InventoryLocationsForm(ctx)
+            Case sender Is BtnRackPositions : frm = New RackPositionsForm(ctx)
+            Case sender Is BtnOutboundTasks : frm = New OutboundTasksForm(ctx)
+            Case sender Is BtnInsurances : frm = New InsurancesForm(ctx)
+            Case Else : frm = New SummaryInsurancesForm(ctx)
+        End Select
         frm.Show()
     End Sub
 
