@@ -2,6 +2,8 @@ Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Drives the program's forms under Xvfb as a user would: on one STA thread with a message loop.
 ''' </summary>
@@ -11,6 +13,10 @@ Public Module Ui
     ''' A hidden form on the one STA thread that runs every form of the tests, with its message loop.
     ''' </summary>
     Private Pump As Form
+    ''' <summary>
+    ''' How many OnModal calls are waiting for any form, a message box among them.
+    ''' </summary>
+    Private Expecting As Integer
 
     ''' <summary>
     ''' Runs Body on the forms' thread and rethrows what it throws; the forms it left open are closed.
@@ -32,11 +38,21 @@ Public Module Ui
         End If
         Dim failure As ExceptionDispatchInfo = Nothing
         Pump.Invoke(Sub()
+                        ' A message box that no OnModal waits for is closed and fails the test.
+                        Dim watchdog As New Windows.Forms.Timer With {.Interval = 200}
+                        AddHandler watchdog.Tick, Sub()
+                                                      Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType.Name = "MessageBoxForm")
+                                                      If box Is Nothing OrElse Expecting > 0 Then Return
+                                                      failure = ExceptionDispatchInfo.Capture(New InvalidOperationException("An unexpected message box: " & box.Text))
+                                                      box.Close()
+                                                  End Sub
+                        watchdog.Start()
                         Try
                             Body()
                         Catch ex As Exception
-                            failure = ExceptionDispatchInfo.Capture(ex)
+                            If failure Is Nothing Then failure = ExceptionDispatchInfo.Capture(ex)
                         Finally
+                            watchdog.Dispose()
                             For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot Pump).ToList
                                 f.Dispose()
                             Next
@@ -84,8 +100,14 @@ Public Module Ui
                                    timer.Start()
                                End Sub
         timer.Start()
-        Open()
-        timer.Dispose()
+        Dim anyForm = GetType(TForm) Is GetType(Form)
+        If anyForm Then Expecting += 1
+        Try
+            Open()
+        Finally
+            If anyForm Then Expecting -= 1
+            timer.Dispose()
+        End Try
         failure?.Throw()
         Assert.Equal(Acts.Length, handled.Count)
     End Sub
@@ -133,7 +155,10 @@ Public Module Ui
     ''' </summary>
     Public Function Open(Of TForm As Form)(Screen As TForm) As TForm
         Screen.Show()
-        WaitFor(Function() Find(Of Button)(Screen, "BtnSearch").Enabled, "its lists")
+        ' Search is on from the start in some screens: their lists are loaded when every enabled
+        ' combo has items.
+        WaitFor(Function() Find(Of Button)(Screen, "BtnSearch").Enabled AndAlso
+                    AllCombos(Screen).All(Function(c) Not c.Enabled OrElse c.Items.Count > 0), "its lists")
         Application.DoEvents()
         Return Screen
     End Function
@@ -145,6 +170,10 @@ Public Module Ui
         Dialog.Controls.OfType(Of ComboBox).Single(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = File
         CType(Dialog.AcceptButton, Button).PerformClick()
     End Sub
+
+    Private Function AllCombos(Parent As Control) As IEnumerable(Of ComboBox)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is ComboBox, {CType(c, ComboBox)}, AllCombos(c)))
+    End Function
 
     Public Function Context(OwnerId As Long, OwnerName As String, DepotId As Long, DepotName As String) As SecurityContext
         Return New SecurityContext With {.Owner = New TMT_OWNERS With {.OWN_ID = OwnerId, .OWN_NAME = OwnerName}, .Depot = New TMT_DEPOTS With {.DPT_ID = DepotId, .DPT_NAME = DepotName}}
