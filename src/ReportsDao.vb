@@ -11,9 +11,11 @@ Public Class ReportsDao
     Public Function GetResults() As List(Of TMT_GET_RESULTS_VL)
         Try
             Dim result As New List(Of TMT_GET_RESULTS_VL)
-            result.Add(New TMT_GET_RESULTS_VL With {.CODE = "", .DESCRIPTION = Util.GetResxMessage("DdlFirstValueName")})
-            result.Add(New TMT_GET_RESULTS_VL With {.CODE = "OK", .DESCRIPTION = Util.GetResxMessage("ReportsResultOkValue")})
-            result.Add(New TMT_GET_RESULTS_VL With {.CODE = "ER", .DESCRIPTION = Util.GetResxMessage("ReportsResultErrorValue")})
+            Using rs As New Resources.ResXResourceSet(My.Resources.langFile)
+                result.Add(New TMT_GET_RESULTS_VL With {.CODE = "", .DESCRIPTION = rs.GetString("DdlFirstValueName")})
+                result.Add(New TMT_GET_RESULTS_VL With {.CODE = "OK", .DESCRIPTION = rs.GetString("ReportsResultOkValue")})
+                result.Add(New TMT_GET_RESULTS_VL With {.CODE = "ER", .DESCRIPTION = rs.GetString("ReportsResultErrorValue")})
+            End Using
             Return result
         Catch ex As Exception
             Throw

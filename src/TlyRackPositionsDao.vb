@@ -14,9 +14,11 @@ Public Class TlyRackPositionsDao
     Public Function GetPairOddColumns() As List(Of TLY_RACK_POSITIONS_COL_VL)
         Try
             Dim result As New List(Of TLY_RACK_POSITIONS_COL_VL)
-            result.Add(New TLY_RACK_POSITIONS_COL_VL With {.CODE = "", .DESCRIPTION = Util.GetResxMessage("DdlFirstValueName")})
-            result.Add(New TLY_RACK_POSITIONS_COL_VL With {.CODE = "P", .DESCRIPTION = Util.GetResxMessage("TlyRackPositionsPairValue")})
-            result.Add(New TLY_RACK_POSITIONS_COL_VL With {.CODE = "I", .DESCRIPTION = Util.GetResxMessage("TlyRackPositionsOddValue")})
+            Using rs As New Resources.ResXResourceSet(My.Resources.langFile)
+                result.Add(New TLY_RACK_POSITIONS_COL_VL With {.CODE = "", .DESCRIPTION = rs.GetString("DdlFirstValueName")})
+                result.Add(New TLY_RACK_POSITIONS_COL_VL With {.CODE = "P", .DESCRIPTION = rs.GetString("TlyRackPositionsPairValue")})
+                result.Add(New TLY_RACK_POSITIONS_COL_VL With {.CODE = "I", .DESCRIPTION = rs.GetString("TlyRackPositionsOddValue")})
+            End Using
             Return result
         Catch ex As Exception
             Throw

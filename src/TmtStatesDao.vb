@@ -11,9 +11,11 @@ Public Class TmtStatesDao
     Public Function GetTlyStateTypes() As List(Of TLY_STATE_TYPES_VL)
         Try
             Dim result As New List(Of TLY_STATE_TYPES_VL)
-            result.Add(New TLY_STATE_TYPES_VL With {.CODE = "", .DESCRIPTION = Util.GetResxMessage("DdlFirstValueName")})
-            result.Add(New TLY_STATE_TYPES_VL With {.CODE = "A", .DESCRIPTION = Util.GetResxMessage("TlyStateTypesActiveValue")})
-            result.Add(New TLY_STATE_TYPES_VL With {.CODE = "I", .DESCRIPTION = Util.GetResxMessage("TlyStateTypesInactiveValue")})
+            Using rs As New Resources.ResXResourceSet(My.Resources.langFile)
+                result.Add(New TLY_STATE_TYPES_VL With {.CODE = "", .DESCRIPTION = rs.GetString("DdlFirstValueName")})
+                result.Add(New TLY_STATE_TYPES_VL With {.CODE = "A", .DESCRIPTION = rs.GetString("TlyStateTypesActiveValue")})
+                result.Add(New TLY_STATE_TYPES_VL With {.CODE = "I", .DESCRIPTION = rs.GetString("TlyStateTypesInactiveValue")})
+            End Using
             Return result
         Catch ex As Exception
             Throw
