@@ -1,12 +1,13 @@
 ' Stand-in for Microsoft's ReportViewer WinForms control (Microsoft.Reporting.WinForms), which no
 ' package registry serves. This is a plain stand-in renderer, not the real control: it reads the
-' embedded .rdlc, shows the report parameters and the rows of the bound data sources as plain
-' text, and renders that same text as a simple PDF.
+' embedded .rdlc, shows its body as plain text lines (text boxes, and tables with a line per row of
+' their data set), and renders those same lines as a simple PDF.
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.CompilerServices
 Imports System.Text
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports System.Xml
 
@@ -87,7 +88,7 @@ Namespace Global.Microsoft.Reporting.WinForms
                     Next
                 End If
                 If stream Is Nothing Then Throw New InvalidOperationException("Report definition resource not found: " & value)
-                Dim doc As New XmlDocument()
+                Dim doc As New XmlDocument() With {.PreserveWhitespace = True}
                 Using stream
                     doc.Load(stream)
                 End Using
@@ -131,36 +132,103 @@ Namespace Global.Microsoft.Reporting.WinForms
             Return BuildPdf(RenderLines())
         End Function
 
-        ' The report as text lines: the parameters, then each DataSet's name, field header and rows.
+        ' The report as text lines, in document order: each text box of the body, each table's header
+        ' row, a row per row of its data set and its total row (cells joined by " | "), then the text
+        ' boxes of the page footer. The stand-in renders the whole report as page 1.
         Friend Function RenderLines() As List(Of String)
             Dim lines As New List(Of String)
             If _definition Is Nothing Then Return lines
-            For Each name As String In ParameterNames()
-                Dim v As String = Nothing
-                _values.TryGetValue(name, v)
-                lines.Add(name & ": " & v)
-            Next
-            For Each ds As XmlElement In Children(Children(_definition.DocumentElement, "DataSets"), "DataSet")
-                Dim dsName As String = ds.GetAttribute("Name")
-                Dim fieldNames As New List(Of String)
-                Dim members As New List(Of String)
-                For Each f As XmlElement In Children(Children(ds, "Fields"), "Field")
-                    fieldNames.Add(f.GetAttribute("Name"))
-                    Dim df As XmlElement = Children(f, "DataField").FirstOrDefault()
-                    members.Add(If(df IsNot Nothing AndAlso df.InnerText.Trim() <> "", df.InnerText.Trim(), f.GetAttribute("Name")))
-                Next
-                lines.Add("")
-                lines.Add(dsName)
-                lines.Add(String.Join(" | ", fieldNames))
-                Dim source As ReportDataSource = _dataSources.FirstOrDefault(Function(s) s.Name = dsName)
-                If source Is Nothing OrElse source.Value Is Nothing Then Continue For
-                Dim rows As IEnumerable = If(TypeOf source.Value Is DataTable, DirectCast(source.Value, DataTable).Rows, TryCast(source.Value, IEnumerable))
-                If rows Is Nothing Then Continue For
-                For Each row As Object In rows
-                    lines.Add(String.Join(" | ", members.Select(Function(m) Cell(row, m))))
+            CheckReferences()
+            Dim report As XmlElement = _definition.DocumentElement
+            Dim executionTime As Date = Date.Now
+            Dim sections = Children(report, "Body").Concat(Children(Children(report, "Page"), "PageFooter"))
+            For Each item As XmlElement In Children(sections, "ReportItems").SelectMany(Function(r) r.ChildNodes.OfType(Of XmlElement)())
+                If item.LocalName = "Textbox" Then lines.Add(Text(item, Nothing, Nothing, Nothing, executionTime))
+                If item.LocalName <> "Tablix" Then Continue For
+                Dim dsName As String = Children(item, "DataSetName").Single().InnerText
+                Dim fields As Dictionary(Of String, String) = FieldMembers(dsName)
+                Dim rows As List(Of Object) = DataRows(dsName)
+                Dim members As List(Of XmlElement) = Children(Children(Children(item, "TablixRowHierarchy"), "TablixMembers"), "TablixMember").ToList()
+                Dim tableRows As List(Of XmlElement) = Children(Children(Children(item, "TablixBody"), "TablixRows"), "TablixRow").ToList()
+                For i As Integer = 0 To tableRows.Count - 1
+                    Dim cells As List(Of XmlElement) = Children(Children(Children(Children(tableRows(i), "TablixCells"), "TablixCell"), "CellContents"), "Textbox").ToList()
+                    ' The row of the details group repeats for each data row; the others show once.
+                    Dim perRow As IEnumerable(Of Object) = If(Children(members(i), "Group").Any(), rows, {Nothing})
+                    For Each row As Object In perRow
+                        lines.Add(String.Join(" | ", cells.Select(Function(c) Text(c, fields, rows, row, executionTime))))
+                    Next
                 Next
             Next
             Return lines
+        End Function
+
+        ' As the real control does when it compiles the report: each Parameters!N names a declared
+        ' parameter, each Fields!N a field of the data set of the table around it.
+        Private Sub CheckReferences()
+            Dim declared As List(Of String) = ParameterNames()
+            For Each value As XmlElement In _definition.GetElementsByTagName("Value", _definition.DocumentElement.NamespaceURI)
+                If value.ParentNode.LocalName <> "TextRun" Then Continue For
+                For Each m As Match In Regex.Matches(value.InnerText, "(Parameters|Fields)!(\w+)")
+                    Dim name As String = m.Groups(2).Value
+                    If m.Groups(1).Value = "Parameters" AndAlso Not declared.Contains(name) Then
+                        Throw New InvalidOperationException("The Value expression for a text run refers to a nonexistent report parameter '" & name & "'.")
+                    End If
+                    If m.Groups(1).Value <> "Fields" Then Continue For
+                    Dim table As XmlNode = value.ParentNode
+                    Do Until table Is Nothing OrElse table.LocalName = "Tablix"
+                        table = table.ParentNode
+                    Loop
+                    If table Is Nothing OrElse Not FieldMembers(Children(DirectCast(table, XmlElement), "DataSetName").Single().InnerText).ContainsKey(name) Then
+                        Throw New InvalidOperationException("The Value expression for a text run refers to the field '" & name & "', which is not a field of the data set of its table.")
+                    End If
+                Next
+            Next
+        End Sub
+
+        ' A text box's text: its text runs, each plain text or one of the expressions the reports use,
+        ' shown with its Format where it has one.
+        Private Function Text(box As XmlElement, fields As Dictionary(Of String, String), rows As List(Of Object), row As Object, executionTime As Date) As String
+            Dim result As New StringBuilder()
+            For Each run As XmlElement In Children(Children(Children(Children(box, "Paragraphs"), "Paragraph"), "TextRuns"), "TextRun")
+                Dim expression As String = Children(run, "Value").Single().InnerText
+                Dim format As String = Children(Children(run, "Style"), "Format").Select(Function(f) f.InnerText).FirstOrDefault()
+                Dim v As Object = expression
+                Dim m As Match = Regex.Match(expression, "^=(Parameters|Fields|Sum\(Fields)!(\w+)\.Value\)?$")
+                If m.Success AndAlso m.Groups(1).Value = "Parameters" Then
+                    v = Nothing
+                    _values.TryGetValue(m.Groups(2).Value, v)
+                ElseIf m.Success AndAlso m.Groups(1).Value = "Fields" Then
+                    v = FieldValue(row, fields(m.Groups(2).Value))
+                ElseIf m.Success Then
+                    v = rows.Sum(Function(r) Convert.ToDecimal(If(FieldValue(r, fields(m.Groups(2).Value)), 0D)))
+                ElseIf expression = "=Globals!ExecutionTime" Then
+                    v = executionTime
+                ElseIf expression = "=Globals!PageNumber" Then
+                    v = 1
+                ElseIf expression.StartsWith("=") Then
+                    Throw New NotSupportedException("The report stand-in does not evaluate " & expression)
+                End If
+                If v Is Nothing Then Continue For
+                result.Append(If(format IsNot Nothing AndAlso TypeOf v Is IFormattable,
+                                 DirectCast(v, IFormattable).ToString(format, Globalization.CultureInfo.CurrentCulture),
+                                 Convert.ToString(v, Globalization.CultureInfo.CurrentCulture)))
+            Next
+            Return result.ToString()
+        End Function
+
+        ' The members that a data set's fields read (its DataField, else the field's name), by field name.
+        Private Function FieldMembers(dsName As String) As Dictionary(Of String, String)
+            Dim ds As XmlElement = Children(Children(_definition.DocumentElement, "DataSets"), "DataSet").Single(Function(d) d.GetAttribute("Name") = dsName)
+            Return Children(Children(ds, "Fields"), "Field").ToDictionary(
+                Function(f) f.GetAttribute("Name"),
+                Function(f) Children(f, "DataField").Select(Function(d) d.InnerText.Trim()).Where(Function(d) d <> "").DefaultIfEmpty(f.GetAttribute("Name")).First())
+        End Function
+
+        Private Function DataRows(dsName As String) As List(Of Object)
+            Dim source As ReportDataSource = _dataSources.FirstOrDefault(Function(s) s.Name = dsName)
+            If source Is Nothing Then Throw New InvalidOperationException("A data source instance has not been supplied for the data source '" & dsName & "'.")
+            Dim rows As IEnumerable = If(TypeOf source.Value Is DataTable, DirectCast(source.Value, DataTable).Rows, TryCast(source.Value, IEnumerable))
+            Return If(rows, New Object() {}).Cast(Of Object)().ToList()
         End Function
 
         Private Function ParameterNames() As List(Of String)
@@ -175,7 +243,7 @@ Namespace Global.Microsoft.Reporting.WinForms
             Return Children({parent}, localName)
         End Function
 
-        Private Shared Function Cell(row As Object, member As String) As String
+        Private Shared Function FieldValue(row As Object, member As String) As Object
             Dim v As Object = Nothing
             If TypeOf row Is DataRow Then
                 Dim dr As DataRow = DirectCast(row, DataRow)
@@ -184,9 +252,7 @@ Namespace Global.Microsoft.Reporting.WinForms
                 Dim prop As PropertyInfo = row.GetType().GetProperty(member)
                 If prop IsNot Nothing Then v = prop.GetValue(row, Nothing)
             End If
-            If v Is Nothing OrElse TypeOf v Is DBNull Then Return ""
-            If TypeOf v Is Date Then Return DirectCast(v, Date).ToShortDateString()
-            Return Convert.ToString(v, Globalization.CultureInfo.CurrentCulture)
+            Return If(TypeOf v Is DBNull, Nothing, v)
         End Function
 
         ' A plain PDF 1.4: landscape Letter pages of Helvetica text (WinAnsiEncoding); long lines wrap.

@@ -21,9 +21,10 @@ Public Class ScreenTests
                    Ui.Click(frm, "BtnSearch")
                    Ui.Click(frm, "BtnSearch")
                    Dim text = Ui.Report(frm)
-                   Assert.Contains("OwnerNameValue: DUEÑO 903", text)
-                   Assert.Contains("CopyrightLbl: " & String.Format(Util.GetResxMessage("DefaultRdclCopyrightLbl"), "Dueño 903"), text)
-                   Assert.Contains("A-01 | X1 | Arroz blanco", text)
+                   Assert.Contains("Propietario: DUEÑO 903", text)
+                   Assert.Contains(vbCrLf & String.Format(Util.GetResxMessage("DefaultRdclCopyrightLbl"), "Dueño 903"), text)
+                   Assert.Contains("SKU | SKU2 | DESCRIPCIÓN | EAN13", text)
+                   Assert.Contains("A-01 | X1 | Arroz blanco |  | A |  | 10,0000 | 2,0000 | 8,0000", text)
                    Assert.Contains("C-03", text)
                    Assert.DoesNotContain("B-02", text)
                    Assert.Equal(1, Ui.Viewer(frm).LocalReport.DataSources.Where(Function(d) d.Name = "DataSet1").Count)
@@ -36,10 +37,12 @@ Public Class ScreenTests
         Ui.Run(Sub()
                    Dim frm As New InventorySkuViewForm(Ctx, row)
                    frm.Show()
-                   Ui.WaitFor(Function() Ui.Report(frm).Contains("DataSet4"))
+                   Ui.WaitFor(Function() Ui.Report(frm).Contains("Total"))
                    Dim text = Ui.Report(frm)
-                   Assert.Contains("L1 | R1-1-1", text)
-                   Assert.Contains("L2 | R1-2-1", text)
+                   Assert.Contains("Contenedor (LPN) | Ubicación | Cantidad", text)
+                   Assert.Contains("L1 | R1-1-1 | 4,0000", text)
+                   Assert.Contains("L2 | R1-2-1 | 6,0000", text)
+                   Assert.Contains("Total |  | 10,0000 | 0,0000 | 0,0000 | 10,0000", text)
                    Assert.Contains("A-01 | X1", text)
                End Sub)
     End Sub
@@ -65,6 +68,7 @@ Public Class ScreenTests
                    Ui.Find(Of ComboBox)(frm, "CmbState").SelectedValue = "DO"
                    Ui.Click(frm, "BtnSearch")
                    Dim text = Ui.Report(frm)
+                   Assert.Contains("Contenedor (LPN) | Ubicación del LPN | Estado de la ubicación", text)
                    Assert.Contains("| L1 |", text)
                    Assert.DoesNotContain("| L2 |", text)
                    Ui.Click(frm, "BtnItemsSupr")
@@ -86,7 +90,8 @@ Public Class ScreenTests
                    Ui.Find(Of CheckBox)(frm, "ChkDLState").Checked = True
                    Ui.Click(frm, "BtnSearch")
                    Dim text = Ui.Report(frm)
-                   Assert.Contains("R1-4-2", text)
+                   Assert.Contains("Posición | Multirreferencia | Estado", text)
+                   Assert.Contains("R1-4-2 |  | LIBRE", text)
                    Assert.Contains("R2-3-1", text)
                    Assert.DoesNotContain("R1-1-1", text)
                    ' DataSet3 counts every state of the depot.
@@ -118,6 +123,7 @@ Public Class ScreenTests
                    Ui.Find(Of DateTimePicker)(frm, "DtpDateBegin").Value = ReportRows.Day.AddDays(1)
                    Ui.Find(Of DateTimePicker)(frm, "DtpDateEnd").Value = ReportRows.Day.AddDays(1)
                    Ui.Click(frm, "BtnSearch")
+                   Assert.Contains("TAREA | PROCESO | PEDIDO", Ui.Report(frm))
                    Assert.Contains("9032 | 32 | P2", Ui.Report(frm))
                    ' The end day is kept whole, the day before it is out.
                    Ui.Find(Of DateTimePicker)(frm, "DtpDateBegin").Value = ReportRows.Day
@@ -136,8 +142,9 @@ Public Class ScreenTests
                    Ui.Find(Of DateTimePicker)(frm, "DtpEndDate").Value = ReportRows.Day
                    Ui.Click(frm, "BtnSearch")
                    Dim text = Ui.Report(frm)
-                   Assert.Contains("DptNameLbl: BODEGA 903", text)
-                   Assert.Contains("200", text)
+                   Assert.Contains("Bodega: BODEGA 903", text)
+                   Assert.Contains("Fecha | Valor del inventario", text)
+                   Assert.Contains("10/03/2026 | 200,0000", text)
                    Assert.DoesNotContain("300", text)
                End Sub)
     End Sub
@@ -159,7 +166,7 @@ Public Class ScreenTests
                End Sub)
         Dim bytes = IO.File.ReadAllBytes(file)
         Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(bytes, 0, 4))
-        Assert.Contains("(DptNameLbl: BODEGA 903)", Text.Encoding.ASCII.GetString(bytes))
+        Assert.Contains("(11/03/2026 | 300,0000 | 0,0100 | 3,0000)", Text.Encoding.ASCII.GetString(bytes))
         IO.File.Delete(file)
     End Sub
 

@@ -17,8 +17,8 @@ Public Class StartTests
                    Dim screen = Ui.Open(Application.OpenForms.OfType(Of InventoryItemsForm).Single)
                    Ui.Click(screen, "BtnSearch")
                    Dim text = Ui.Report(screen)
-                   Assert.Contains("DepotNameValue: BODEGA NORTE", text)
-                   Assert.Contains("OwnerNameValue: TEXTILES ANDINOS LTDA", text)
+                   Assert.Contains("Bodega: BODEGA NORTE", text)
+                   Assert.Contains("Propietario: TEXTILES ANDINOS LTDA", text)
                    Assert.Contains("TEL-ALG", text)
                    Assert.DoesNotContain("ARZ-500", text)
                    ' The SKU view opens on the item picked and its stock row in the depot.
@@ -28,7 +28,7 @@ Public Class StartTests
                                                                                             Ui.Click(f, "BtnSelect")
                                                                                         End Sub)
                    Dim sku = Application.OpenForms.OfType(Of InventorySkuViewForm).Single
-                   Ui.WaitFor(Function() Ui.Report(sku).Contains("DataSet4"))
+                   Ui.WaitFor(Function() Ui.Report(sku).Contains("Total"))
                    Assert.Contains("TEL-ALG | 7709876500011 | 7709876500011 | A | TELA DE ALGODÓN", Ui.Report(sku))
                End Sub)
     End Sub
