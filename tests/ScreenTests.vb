@@ -63,6 +63,7 @@ Public Class ScreenTests
                                                                                     Ui.Click(f, "BtnSelect")
                                                                                 End Sub)
                    Assert.Equal("TEL-ALG-TELA DE ALGODÓN", Ui.Find(Of Label)(frm, "LblItemValue").Text)
+                   Ui.AssertDrawn(frm, "LblOwnerValue", "LblItemValue")
                    Ui.Find(Of ComboBox)(frm, "CmbSection").SelectedValue = 9031L
                    Ui.Find(Of ComboBox)(frm, "CmbPairOdd").SelectedValue = "I"
                    Ui.Find(Of ComboBox)(frm, "CmbState").SelectedValue = "DO"
@@ -87,6 +88,7 @@ Public Class ScreenTests
     Public Sub RackPositionsShowTheFlaggedStatesTotalsAndRefuseATextColumn()
         Ui.Run(Sub()
                    Dim frm = Ui.Open(New RackPositionsForm(Ctx))
+                   Ui.AssertDrawn(frm, "LblOwnerValue", "LblItemValue")
                    Ui.Find(Of CheckBox)(frm, "ChkDLState").Checked = True
                    Ui.Click(frm, "BtnSearch")
                    Dim text = Ui.Report(frm)
@@ -120,6 +122,7 @@ Public Class ScreenTests
                                                                                       Ui.Click(f, "BtnSelect")
                                                                                   End Sub)
                    Assert.Equal({"CLIENTE 903 BETA", "CIUDAD 903 DOS"}, {Ui.Find(Of Label)(frm, "LblCustomerValue").Text, Ui.Find(Of Label)(frm, "LblCityValue").Text})
+                   Ui.AssertDrawn(frm, "LblCustomerValue", "LblCityValue")
                    Ui.Find(Of DateTimePicker)(frm, "DtpDateBegin").Value = ReportRows.Day.AddDays(1)
                    Ui.Find(Of DateTimePicker)(frm, "DtpDateEnd").Value = ReportRows.Day.AddDays(1)
                    Ui.Click(frm, "BtnSearch")

@@ -23,6 +23,9 @@ Public Module Ui
     ''' </summary>
     Public Sub Run(Body As Action)
         If Pump Is Nothing Then
+            ' As the program's application framework does before its first window.
+            Application.EnableVisualStyles()
+            Application.SetCompatibleTextRenderingDefault(False)
             Dim ready As New ManualResetEvent(False)
             Dim t As New Thread(Sub()
                                     Pump = New Form With {.ShowInTaskbar = False}
@@ -133,6 +136,16 @@ Public Module Ui
     ''' </summary>
     Public Sub SelectRow(Grid As DataGridView, Row As Integer)
         Grid.CurrentCell = Grid.Rows(Row).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+    End Sub
+
+    ''' <summary>
+    ''' Mono draws no text at all in a label too low for it: each label's text fits its height.
+    ''' </summary>
+    Public Sub AssertDrawn(Parent As Control, ParamArray Names As String())
+        For Each Name In Names
+            Dim l = Find(Of Label)(Parent, Name)
+            Assert.True(l.ClientSize.Height - l.Padding.Vertical >= l.Font.Height, Name & " is too low to draw its text")
+        Next
     End Sub
 
     Public Function Column(Grid As DataGridView, Name As String) As String()
