@@ -65,6 +65,7 @@ Public Class TmtCitiesDao
     Public Function GetCiDeoCou(CityId As Long) As TMT_CIT_DEP_COU
         Try
             Return (From v In Query(0, 0, CityId, Nothing, Nothing)
+                    Where v.CIT_ID = CityId
                     Select New TMT_CIT_DEP_COU With {.CIT_ID = v.CIT_ID, .CIT_NAME = v.CIT_NAME, .DEP_ID = v.DEP_ID, .DEP_NAME = v.DEP_NAME, .COU_ID = v.COU_ID, .COU_NAME = v.COU_NAME}).FirstOrDefault
         Catch ex As Exception
             Throw

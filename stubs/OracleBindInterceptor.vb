@@ -1,8 +1,9 @@
 ' Part of the Oracle stand-in (stubs/), registered in App.config: the given SQL binds parameters
 ' Oracle style (:NAME), but MySql.Data only knows @NAME. Before each command runs, this turns
 ' :NAME into @NAME for each parameter the command carries, whole names only (:OBO_ORDER leaves
-' :OBO_ORDERX alone); a parameter named ":NAME" is renamed NAME. It also turns the provider's
-' modulo "(a % b)", which MariaDB's Oracle mode does not read, into Oracle's MOD(a, b).
+' :OBO_ORDERX alone); a parameter named ":NAME" is renamed NAME. It binds an empty text as NULL,
+' as Oracle reads it. It also turns the provider's modulo "(a % b)", which MariaDB's Oracle mode
+' does not read, into Oracle's MOD(a, b).
 Imports System.Data.Common
 Imports System.Data.Entity.Infrastructure.Interception
 Imports System.Text.RegularExpressions
@@ -17,6 +18,7 @@ Namespace Global.Stubs
             If sql Is Nothing Then Return
             sql = Regex.Replace(sql, "\(([^()%']+) % ([^()%']+)\)", "MOD($1, $2)")
             For Each p As DbParameter In command.Parameters
+                If TypeOf p.Value Is String AndAlso CStr(p.Value) = "" Then p.Value = DBNull.Value
                 Dim name = p.ParameterName.TrimStart(":"c, "@"c)
                 If name = "" Then Continue For
                 p.ParameterName = name

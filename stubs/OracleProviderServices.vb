@@ -3,7 +3,9 @@
 ' version 6.9.5 (the only one served for EF6) turns into wrong SQL, where Oracle's provider does
 ' not: a Boolean CASE (VB If(c, a, b) in a Where) makes its SQL generator fail when the query is also
 ' ordered, so it becomes (c AND a) OR (NOT c AND b); and Contains with a bound text becomes a LIKE
-' on the parameter's name, so it becomes IndexOf(text, column) > 0 (LOCATE).
+' on the parameter's name, so it becomes IndexOf(text || Left(column, 0), column) > 0 (LOCATE):
+' a blank text, bound as NULL as Oracle reads it, then matches any value that is not NULL, as
+' Oracle's LIKE '%' || NULL || '%' does (a constant '' would be bound as NULL too).
 Imports System.Data.Common
 Imports System.Data.Entity.Core.Common
 Imports System.Data.Entity.Core.Common.CommandTrees
@@ -55,8 +57,14 @@ Namespace Global.Stubs
 
             Public Overrides Function Visit(expression As DbFunctionExpression) As DbExpression
                 Dim visited = CType(MyBase.Visit(expression), DbFunctionExpression)
-                If visited.Function.FullName <> "Edm.IndexOf" OrElse visited.Arguments(0).ExpressionKind <> DbExpressionKind.ParameterReference Then Return visited
-                Return visited.Function.Invoke(EdmFunctions.Concat(visited.Arguments(0), DbExpression.FromString("")), visited.Arguments(1))
+                If visited.Function.FullName <> "Edm.IndexOf" OrElse Not ReadsParameter(visited.Arguments(0)) Then Return visited
+                Return visited.Function.Invoke(EdmFunctions.Concat(visited.Arguments(0), EdmFunctions.Left(visited.Arguments(1), DbExpression.FromInt64(0))), visited.Arguments(1))
+            End Function
+
+            ' A bound text, or a function of one such as its ToLower.
+            Private Shared Function ReadsParameter(expression As DbExpression) As Boolean
+                Dim invoked = TryCast(expression, DbFunctionExpression)
+                Return expression.ExpressionKind = DbExpressionKind.ParameterReference OrElse (invoked IsNot Nothing AndAlso invoked.Arguments.Any(AddressOf ReadsParameter))
             End Function
 
         End Class

@@ -113,6 +113,8 @@ Public Class ServiceReportsTests
         Assert.Equal(1L, Service.TmtCitiesGetCountByFind(903, 9031, 9031, "", "I"))
         Dim city = Reports.TmtCitiesGetCitDeoCou(9034)
         Assert.Equal({"CIUDAD 903 CUATRO", "DEPTO B", "PAÍS 903"}, {city.CIT_NAME, city.DEP_NAME, city.COU_NAME})
+        ' Id 0 is the lists' "all cities" entry, no city.
+        Assert.Null(Reports.TmtCitiesGetCitDeoCou(0))
     End Sub
 
     <Fact>
@@ -170,6 +172,13 @@ Public Class ServiceReportsTests
         Assert.Equal({"BETO"}, Service.TmtTaskUsersV03GetList(903, 903, AllState:=True, TaskTypeId:=2).Select(Function(t) t.USR_NAME))
         Assert.Equal({9032L}, Reports.VinKardexVo1GetByFilter(903, PackingSlip:=11).Select(Function(k) k.KAR_ID))
         Assert.Equal({9032L}, Reports.VobDeliveryOrdersVo1GetCList(903, 903, CarrierId:=9032).Select(Function(d) d.TPS_ID))
+        ' A blank text is no filter: Oracle reads a bound '' as NULL.
+        Dim kardex = Function(reason As String) Reports.VinKardexVo1GetByFilter(903, Reason:=reason).Select(Function(k) k.KAR_ID)
+        Assert.Equal({9031L, 9032L}, kardex(""))
+        Assert.Equal(kardex(Nothing), kardex(""))
+        Dim deliveries = Function(order As String) Reports.VobDeliveryOrdersVo1GetCList(903, 903, Order:=order).Select(Function(d) d.TPS_ID)
+        Assert.Equal({9031L, 9032L}, deliveries(""))
+        Assert.Equal(deliveries(Nothing), deliveries(""))
         Assert.Equal({9031L}, Reports.VobIncompleteShipmentsVo1GetByFilter(903, 903, DateBegin:=ReportRows.Day, DateEnd:=ReportRows.Day).Select(Function(i) i.OOL_ID))
         Assert.Equal({9032L}, Service.TobPackingOrdersGetListVo2(903, 903, 32, 0, Nothing, Nothing, 0, Nothing, Nothing, "A-01").Select(Function(p) p.PCO_ID))
         Assert.Equal({9032L}, Reports.VinOutboundOrderBkVo1GetByFilter(903, 903, Sku:="B-02", Description:="Az").Select(Function(o) o.OOL_ID))
