@@ -22,7 +22,7 @@ Public Class FindTmtCitiesForm
     Private Sub SetResources()
         Using resourceSet As New ResXResourceSet(My.Resources.LangFile)
             'FORM
-            Name = resourceSet.GetString("TmtCitiesNameFrm")
+            Text = resourceSet.GetString("TmtCitiesNameFrm")
             'HEADER
             LblTitle.Text = resourceSet.GetString("TmtCitiesFindLbl")
 
@@ -70,17 +70,19 @@ Public Class FindTmtCitiesForm
         Try
             Countries = ServiceReports.TmtCountriesGetCList(State)
         Catch ex As Exception
-            MessageBox.Show("Error, " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            ' The worker hands the failure to RunWorkerCompleted in e.Error, on the UI thread.
+            Throw
         End Try
     End Sub
     ''' <summary>
     ''' Runs after the country query finishes. FlatLoad is still False while the combo is bound
     ''' here, so the change events raised by binding only clear the lower lists and query no
-    ''' departments.
+    ''' departments. A failed query or binding is shown, and search stays disabled.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
             Me.Cursor = Cursors.WaitCursor
+            If e.Error IsNot Nothing Then Throw e.Error
 
             'Fill the data to Combobox Country
             CmbCountry.DataSource = Countries.ToArray
@@ -94,11 +96,11 @@ Public Class FindTmtCitiesForm
             'ApplyCustomStyle
             ApplyCustomStyleDG1()
 
-        Catch ex As Exception
-            Throw
-        Finally
             'Activate Controls
             BtnSearch.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show("Error, " + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
             Me.Cursor = Cursors.Default
             CmbCountry.Focus()
             ' Set in Finally so country changes work even if binding or styling failed.
@@ -131,7 +133,7 @@ Public Class FindTmtCitiesForm
 
             DataGridView1.DataSource = ServiceReports.TmtCitiesFind(CurrentIndex, Range,
                                                             CmbCountry.SelectedValue, CmbDepartment.SelectedValue,
-                                                            CmbCity.SelectedValue, TxtName.Text, Util.StateMaintenance.I.ToString())
+                                                            CmbCity.SelectedValue, TxtName.Text, Util.StateMaintenance.I.ToString(), SortColumn)
             ' Rebinding may rebuild the columns (it does under Mono), so they are styled again.
             ApplyCustomStyleDG1()
             ' Takes the same filters as the page query above. Both argument lists must stay in
@@ -365,7 +367,8 @@ Public Class FindTmtCitiesForm
     End Sub
 
     Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        ' As the search button: not before the lists and the grid are loaded.
+        If e.KeyCode = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub

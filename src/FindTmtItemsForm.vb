@@ -38,7 +38,7 @@ Public Class FindTmtItemsForm
 
     Private Sub SetResources()
         Using rm As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = rm.GetString("TmtItemsNameFrm")
+            Me.Text = rm.GetString("TmtItemsNameFrm")
             LblTitle.Text = rm.GetString("TmtItemsFindLbl")
             LblOwnerName.Text = "(" & Owner.OWN_NAME & ")"
             BtnSearch.Text = rm.GetString("AppSearchBtn")
@@ -145,7 +145,8 @@ Public Class FindTmtItemsForm
         Try
             ItemTypes = Me.ServiceReports.TmtItemTypesGetCList(Owner.OWN_ID, Nothing)
         Catch ex As Exception
-            'Continue
+            ' The worker hands the failure to RunWorkerCompleted in e.Error, on the UI thread.
+            Throw
         End Try
     End Sub
 
@@ -153,6 +154,7 @@ Public Class FindTmtItemsForm
         Try
             ' RunWorkerCompleted runs on the UI thread that started the worker, so controls can be
             ' touched here but not in DoWork.
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbTypeItem.DataSource = ItemTypes.ToArray
             CmbTypeItem.DisplayMember = "ITT_DESCRIPTION"
             CmbTypeItem.ValueMember = "ITT_ID"
@@ -165,12 +167,14 @@ Public Class FindTmtItemsForm
             DataGridView1.DataSource = New List(Of VMT_ITEMS_VO1)
 
             ApplyCustomStyleDG1()
-        Catch ex As Exception
-            Throw
-        Finally
-            ' Search stays disabled from Load until here. This runs even if binding throws, so the
-            ' form never stays locked with a wait cursor.
+
+            ' Search stays disabled from Load until here, and after a failed load.
             BtnSearch.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
+            ' This runs even if the load or binding failed, so the form never stays locked with a
+            ' wait cursor.
             Me.Cursor = Cursors.Default
             TxtSku.Focus()
 
@@ -309,7 +313,8 @@ Public Class FindTmtItemsForm
     End Sub
 
     Private Sub TxtSku_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtSku.KeyUp, TxtDescription.KeyUp, CmbTypeItem.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        ' As the search button: not before the types and the grid are loaded.
+        If e.KeyCode = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub

@@ -18,7 +18,7 @@ Public Class FindTmtOwnerForm
 
     Private Sub SetResources()
         Using rm As New ResXResourceSet(My.Resources.langFile)
-            Me.Name = rm.GetString("TmtOwnersNameFrm")
+            Me.Text = rm.GetString("TmtOwnersNameFrm")
             LblTitle.Text = rm.GetString("TmtOwnersFindLbl")
             BtnSearch.Text = rm.GetString("AppSearchBtn")
             BtnSelect.Text = rm.GetString("AppSelectBtn")

@@ -14,7 +14,7 @@ Public Interface IServiceReports
 
     Function VinInventoryItemsGetCountList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Sku As String, ByVal Sku2 As String, ByVal Description As String, ByVal Ean13 As String, ByVal SlotClassification As String, Optional ByVal Skip As Long = Nothing, Optional ByVal Take As Long = Nothing) As Long
 
-    Function VinInventoryLocationsGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Sku As String, ByVal Sku2 As String, ByVal Description As String, ByVal SlotClassification As String, ByVal Lpn As String, ByVal Location As String, ByVal SectionId As Long, ByVal LaneId As Long, ByVal RackPositionCode As String, ByVal Column As Long, ByVal Height As Long, ByVal PairOdd As String, ByVal Depth As Long, ByVal State As String, ByVal RackPositionOwnerId As Long, ByVal RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
+    Function VinInventoryLocationsGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Sku As String, ByVal Sku2 As String, ByVal Description As String, ByVal Ean13 As String, ByVal SlotClassification As String, ByVal Lpn As String, ByVal Location As String, ByVal SectionId As Long, ByVal LaneId As Long, ByVal RackPositionCode As String, ByVal Column As Long, ByVal Height As Long, ByVal PairOdd As String, ByVal Depth As Long, ByVal State As String, ByVal RackPositionOwnerId As Long, ByVal RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
 
     Function VinInventoryLocationsGetListBySkuId(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal MaiId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
 
@@ -52,7 +52,7 @@ Public Interface IServiceReports
 
     Function TmtCitiesGetCList(Optional ByVal DepartmentId As Long = Nothing, Optional ByVal State As String = "I") As List(Of TMT_CITIES_VL)
 
-    Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As List(Of TMT_CITIES_V01)
+    Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing, Optional ByVal SortExpression As String = Nothing) As List(Of TMT_CITIES_V01)
 
     Function TmtCitiesGetCountByFind(Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As Long
 

@@ -35,22 +35,25 @@ Public Class InventoryLocationsForm
         End If
     End Sub
     ''' <summary>
-    ''' This runs off the UI thread, so it only fetches lists and touches no controls. Any failure
-    ''' leaves the unloaded lists as Nothing.
+    ''' This runs off the UI thread, so it only fetches lists and touches no controls. A failure
+    ''' reaches RunWorkerCompleted in e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             Sections = ServiceReports.TlySectionsGetCList(ctx.Depot.DPT_ID, Nothing)
             PairOddList = ServiceReports.TlyRackPositionsGetPairOddColumns()
             LocationStates = ServiceReports.TlyLocationStatesGetCList()
-        Catch : End Try
+        Catch ex As Exception
+            Throw
+        End Try
     End Sub
     ''' <summary>
-    ''' This runs on the UI thread, where the combos can be bound. Finally re-enables search and
-    ''' restores the cursor even when binding fails.
+    ''' This runs on the UI thread, where the combos can be bound. A failed load or binding is
+    ''' shown, and Finally re-enables search and restores the cursor.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
@@ -69,7 +72,9 @@ Public Class InventoryLocationsForm
             ' Set only after all three combos are bound, so binding-time SelectedValueChanged
             ' events on CmbSection skip the lane lookup.
             FlatLoad = True
-        Catch : Finally
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+        Finally
             BtnSearch.Enabled = True
             Cursor = Cursors.Default
 
@@ -198,7 +203,7 @@ Public Class InventoryLocationsForm
 
             If TxtRackPositionCode.Text <> "" Then RackPositionCode = TxtRackPositionCode.Text
 
-            Dim oList As List(Of VIN_INVENTORY_LOCATIONS_VO1) = ServiceReports.VinInventoryLocationsGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtSku.Text, TxtSku2.Text, TxtDescription.Text, TxtClassification.Text, TxtLpn.Text, TxtLocation.Text, SecId, LaneId, RackPositionCode, Column, Height, PairOdd, Depth, RackPositionState, OwnerId, ItemId)
+            Dim oList As List(Of VIN_INVENTORY_LOCATIONS_VO1) = ServiceReports.VinInventoryLocationsGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, TxtSku.Text, TxtSku2.Text, TxtDescription.Text, TxtEan13.Text, TxtClassification.Text, TxtLpn.Text, TxtLocation.Text, SecId, LaneId, RackPositionCode, Column, Height, PairOdd, Depth, RackPositionState, OwnerId, ItemId)
 
             ' Cleared on every search; otherwise repeated searches would add more sources under
             ' the same names.

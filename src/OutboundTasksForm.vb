@@ -73,7 +73,7 @@ Public Class OutboundTasksForm
     Private Sub SetResources()
 
         Using lrm = New Resources.ResXResourceSet(My.Resources.langFile)
-            Name = lrm.GetString("TinOutboundTaksNameFrm")
+            Text = lrm.GetString("TinOutboundTaksNameFrm")
             LblTitle.Text = lrm.GetString("TinOutboundTaksTitleQueryLbl")
 
             'Buttons
@@ -339,6 +339,8 @@ Public Class OutboundTasksForm
                 ShowCharBtns(1)
 
             End If
+            ' A closed modal dialog is only hidden; its window and controls go with Dispose.
+            frmOwners.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(" " & ex.Message,
@@ -393,6 +395,7 @@ Public Class OutboundTasksForm
                 ShowCharBtnsCustomer(1)
 
             End If
+            frmFind.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(" " & ex.Message,

@@ -56,11 +56,12 @@ Public Class RackPositionsForm
 
     End Sub
     ''' <summary>
-    ''' Runs on the UI thread, so controls may be touched here. Any failure while binding is
-    ''' swallowed, but Finally still re-enables search and restores the cursor.
+    ''' Runs on the UI thread, so controls may be touched here. A failed load or binding is
+    ''' shown, and Finally still re-enables search and restores the cursor.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
 
             CmbSection.DataSource = Sections.ToArray
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
@@ -77,7 +78,8 @@ Public Class RackPositionsForm
             ' Must stay after both combos are bound. See FlatLoad.
             FlatLoad = True
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
             BtnSearch.Enabled = True
             Me.Cursor = Cursors.Default
@@ -104,7 +106,7 @@ Public Class RackPositionsForm
     End Sub
     Private Sub SetResources()
         Using resSet As New Resources.ResXResourceSet(My.Resources.langFile)
-            Me.Name = resSet.GetString("VlyRackPositionsVo2NameFrm")
+            Me.Text = resSet.GetString("VlyRackPositionsVo2NameFrm")
             LblTitle.Text = resSet.GetString("VlyRackPositionsVo2TitleQueryLbl")
             BtnSearch.Text = resSet.GetString("AppSearchBtn")
 

@@ -85,11 +85,11 @@ Public Class ServiceReports
     ''' Column, Height, Depth and the two rack-position ids) cannot carry null, so each call passes
     ''' an actual number.
     ''' </summary>
-    Public Function VinInventoryLocationsGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Sku As String, ByVal Sku2 As String, ByVal Description As String, ByVal SlotClassification As String, ByVal Lpn As String, ByVal Location As String, ByVal SectionId As Long, ByVal LaneId As Long, ByVal RackPositionCode As String, ByVal Column As Long, ByVal Height As Long, ByVal PairOdd As String, ByVal Depth As Long, ByVal State As String, ByVal RackPositionOwnerId As Long, ByVal RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1) Implements IServiceReports.VinInventoryLocationsGetList
+    Public Function VinInventoryLocationsGetList(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal Sku As String, ByVal Sku2 As String, ByVal Description As String, ByVal Ean13 As String, ByVal SlotClassification As String, ByVal Lpn As String, ByVal Location As String, ByVal SectionId As Long, ByVal LaneId As Long, ByVal RackPositionCode As String, ByVal Column As Long, ByVal Height As Long, ByVal PairOdd As String, ByVal Depth As Long, ByVal State As String, ByVal RackPositionOwnerId As Long, ByVal RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1) Implements IServiceReports.VinInventoryLocationsGetList
         Try
             Using Context As New ContextReports
                 Dim VinInventoryLocationsDao As New VinInventoryLocationsDao(Context)
-                Return VinInventoryLocationsDao.GetList(OwnerId, DepotId, Sku, Sku2, Description, SlotClassification, Lpn, Location, SectionId, LaneId, RackPositionCode, Column, Height, PairOdd, Depth, State, RackPositionOwnerId, RackPositonItemId)
+                Return VinInventoryLocationsDao.GetList(OwnerId, DepotId, Sku, Sku2, Description, Ean13, SlotClassification, Lpn, Location, SectionId, LaneId, RackPositionCode, Column, Height, PairOdd, Depth, State, RackPositionOwnerId, RackPositonItemId)
             End Using
         Catch ex As Exception
             Throw ex
@@ -207,7 +207,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
         Try
             Using Context As New ContextReports
                 Dim TmtItemsDao As New TmtItemsDao(Context)
-                Return TmtItemsDao.GetByFilter(OwnerId, Skip, Take, SortExpression, Sku, Description, ItemTypeId, Price, Deleted, Sku2)
+                Return TmtItemsDao.GetByFilter(OwnerId, Skip, Take, SortExpression, Sku, Description, ItemTypeId, Ean13, Price, Deleted, Sku2)
             End Using
         Catch ex As Exception
             Throw
@@ -223,7 +223,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
         Try
             Using Context As New ContextReports
                 Dim TmtItemsDao As New TmtItemsDao(Context)
-                Return TmtItemsDao.GetCountByFilter(OwnerId, Sku, Description, ItemTypeId, Price, Deleted, Sku2)
+                Return TmtItemsDao.GetCountByFilter(OwnerId, Sku, Description, ItemTypeId, Ean13, Price, Deleted, Sku2)
             End Using
         Catch ex As Exception
             Throw
@@ -298,7 +298,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
                 Return VinOutboundOrdersVo1Dao.GetByFilter(OwnerId, DepotId, OrderId, UomId, Sku, Description, FilterDate, DateBegin, DateEnd)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -392,15 +392,16 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
     End Function
 
     ''' <summary>
-    ''' CurrentIndex and Range select the page to return. TmtCitiesGetCountByFind takes the same
-    ''' five filters for the total, so both should be updated together.
+    ''' CurrentIndex and Range select the page to return, in the order of SortExpression when one is
+    ''' given. TmtCitiesGetCountByFind takes the same five filters for the total, so both should be
+    ''' updated together.
     ''' </summary>
-    Public Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceReports.TmtCitiesFind
+    Public Function TmtCitiesFind(ByVal CurrentIndex As Long, ByVal Range As Long, Optional ByVal CountryId As Long = Nothing, Optional ByVal DepartmentId As Long = Nothing, Optional ByVal CityId As Long = Nothing, Optional ByVal Name As String = Nothing, Optional ByVal StateCity As String = Nothing, Optional ByVal SortExpression As String = Nothing) As List(Of TMT_CITIES_V01) Implements IServiceReports.TmtCitiesFind
 
         Try
             Using Context As New ContextReports
                 Dim TmtCitiesDao As New TmtCitiesDao(Context)
-                Return TmtCitiesDao.Find(CurrentIndex, Range, CountryId, DepartmentId, CityId, Name, StateCity)
+                Return TmtCitiesDao.Find(CurrentIndex, Range, CountryId, DepartmentId, CityId, Name, StateCity, SortExpression)
             End Using
         Catch ex As Exception
             Throw
@@ -439,7 +440,7 @@ Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = No
                 Return TmtDepartmentsDao.GetByCList(CountryId, State)
             End Using
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function

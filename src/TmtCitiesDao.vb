@@ -41,11 +41,14 @@ Public Class TmtCitiesDao
     End Function
 
     ''' <summary>
-    ''' One page: Range rows from the zero-based offset CurrentIndex.
+    ''' One page: Range rows from the zero-based offset CurrentIndex, sorted by SortExpression (see
+    ''' Util.OrderBy) when one is given.
     ''' </summary>
-    Public Function Find(CurrentIndex As Long, Range As Long, Optional CountryId As Long = 0, Optional DepartmentId As Long = 0, Optional CityId As Long = 0, Optional Name As String = Nothing, Optional StateCity As String = Nothing) As List(Of TMT_CITIES_V01)
+    Public Function Find(CurrentIndex As Long, Range As Long, Optional CountryId As Long = 0, Optional DepartmentId As Long = 0, Optional CityId As Long = 0, Optional Name As String = Nothing, Optional StateCity As String = Nothing, Optional SortExpression As String = Nothing) As List(Of TMT_CITIES_V01)
         Try
-            Return Query(CountryId, DepartmentId, CityId, Name, StateCity).Skip(CInt(CurrentIndex)).Take(CInt(Range)).ToList
+            Dim Rows = Query(CountryId, DepartmentId, CityId, Name, StateCity)
+            If SortExpression IsNot Nothing Then Rows = Util.OrderBy(Rows, SortExpression)
+            Return Rows.Skip(CInt(CurrentIndex)).Take(CInt(Range)).ToList
         Catch ex As Exception
             Throw
         End Try

@@ -39,7 +39,7 @@ Public Class TmtCustomersFindForm
     End Sub
     Private Sub SetResources()
         Using rm As New ResXResourceSet(My.Resources.langFile)
-            Me.Name = rm.GetString("TmtCustomersNameFrm")
+            Me.Text = rm.GetString("TmtCustomersNameFrm")
             LblTitle.Text = rm.GetString("TmtCustmersFindLbl")
             BtnSearch.Text = rm.GetString("AppSearchBtn")
             BtnSelect.Text = rm.GetString("AppSelectBtn")
@@ -155,17 +155,21 @@ Public Class TmtCustomersFindForm
         Try
             StateTypes = ServiceReports.TlyStateTypes
         Catch ex As Exception
+            ' The worker hands the failure to RunWorkerCompleted in e.Error, on the UI thread.
+            Throw
         End Try
     End Sub
 
     ''' <summary>
     ''' Runs on the UI thread after the state list is loaded. The search button is enabled only
-    ''' here, once the grid has columns and the state combo has a value.
+    ''' here, once the grid has columns and the state combo has a value; a failed load is shown
+    ''' and leaves it disabled.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, _
                                                      ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) _
                                                      Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbState.DataSource = StateTypes.ToArray
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
@@ -176,10 +180,11 @@ Public Class TmtCustomersFindForm
             DataGridView1.DataSource = New List(Of VMT_CUSTOMERS_VO1)
             ApplyCustomStyleDG1()
 
-        Catch ex As Exception
-            Throw
-        Finally
             BtnSearch.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, _
+                            MessageBoxDefaultButton.Button1)
+        Finally
             Me.Cursor = Cursors.Default
             TxtName.Focus()
         End Try
@@ -264,9 +269,8 @@ Public Class TmtCustomersFindForm
     ''' </summary>
     Private Sub InitializeNavigator()
         LblRange.Text = String.Empty
-        ' Nothing here is the Long zero, so this only tests for a nonzero count. The initial -1
-        ' also passes.
-        BtnRefresh.Enabled = EstimatedRowCount <> Nothing
+        ' Only after a search that found rows: the initial -1 means no search has run yet.
+        BtnRefresh.Enabled = EstimatedRowCount > 0
         ' Enabled whenever the page does not start at the first row.
         BtnPreviousRange.Enabled = CurrentIndex <> Nothing
         ' With a count of 120 and Range 50, offset 50 enables it (120 > 100), but offset 100 does
@@ -286,7 +290,7 @@ Public Class TmtCustomersFindForm
     End Sub
 
     Private Sub BtnRefresh_Click(sender As Object, e As EventArgs) Handles BtnRefresh.Click
-        If EstimatedRowCount <> Nothing Then
+        If EstimatedRowCount > 0 Then
             Search(False)
         End If
     End Sub
@@ -316,10 +320,11 @@ Public Class TmtCustomersFindForm
 #End Region
 
     ''' <summary>
-    ''' Enter in any filter field starts a new search from the first row.
+    ''' Enter in any filter field starts a new search from the first row, when the search button
+    ''' would: not before the state list and the grid are loaded.
     ''' </summary>
     Private Sub TxtName_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp, TxtContact.KeyUp, TxtUid.KeyUp, CmbState.KeyUp
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub

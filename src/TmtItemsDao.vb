@@ -38,14 +38,14 @@ Public Class TmtItemsDao
         End Try
     End Function
 
-    Public Function GetByFilter(ByVal OwnerId As Long, ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Price As Decimal = Nothing, Optional ByVal Deleted As String = Nothing, Optional ByVal Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1)
+    Public Function GetByFilter(ByVal OwnerId As Long, ByVal Skip As Long, ByVal Take As Long, ByVal SortExpression As String, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = Nothing, Optional ByVal Price As Decimal = Nothing, Optional ByVal Deleted As String = Nothing, Optional ByVal Sku2 As String = Nothing) As List(Of VMT_ITEMS_VO1)
         Dim query As IQueryable(Of VMT_ITEMS_VO1) = Context.VMT_ITEMS_VO1
         Dim resultQuery As IQueryable(Of VMT_ITEMS_VO1)
         Try
             ' Each optional filter is skipped when its argument is Nothing. For the Long and
             ' Decimal parameters Nothing means zero, so ItemTypeId 0 or Price 0 applies no filter.
-            ' Text filters match substrings in any case.
-            query = query.Where(Function(o) o.MAI_OWNER_ID = OwnerId AndAlso (o.MAI_SKU.ToLower().Contains(Sku.ToLower()) Or (Sku Is Nothing)) AndAlso (o.MAI_SKU2.ToLower().Contains(Sku2.ToLower()) Or (Sku2 Is Nothing)) AndAlso (o.MAI_DESCRIPTION.ToLower().Contains(Description.ToLower()) Or (Description Is Nothing)) AndAlso (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = Nothing) AndAlso (o.MAI_PRICE = Price Or Price = Nothing))
+            ' Text filters match substrings in any case; Ean13 and Deleted must match.
+            query = query.Where(Function(o) o.MAI_OWNER_ID = OwnerId AndAlso (o.MAI_SKU.ToLower().Contains(Sku.ToLower()) Or (Sku Is Nothing)) AndAlso (o.MAI_SKU2.ToLower().Contains(Sku2.ToLower()) Or (Sku2 Is Nothing)) AndAlso (o.MAI_DESCRIPTION.ToLower().Contains(Description.ToLower()) Or (Description Is Nothing)) AndAlso (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = Nothing) AndAlso (o.MAI_EAN13 = Ean13 Or Ean13 Is Nothing) AndAlso (o.MAI_PRICE = Price Or Price = Nothing) AndAlso (o.MAI_DELETED = Deleted Or Deleted Is Nothing))
             ' The default order is SKU, then description, ignoring case. Entity Framework needs an
             ' ordered query before Skip, so this must come before paging.
             query = query.OrderBy(Function(o) o.MAI_SKU.ToLower()).ThenBy(Function(o) o.MAI_DESCRIPTION.ToLower())
@@ -66,13 +66,13 @@ Public Class TmtItemsDao
         End Try
     End Function
 
-    Public Function GetCountByFilter(ByVal OwnerId As Long, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Price As Decimal = Nothing, Optional ByVal Deleted As String = Nothing, Optional ByVal Sku2 As String = Nothing) As Long
+    Public Function GetCountByFilter(ByVal OwnerId As Long, Optional ByVal Sku As String = Nothing, Optional ByVal Description As String = Nothing, Optional ByVal ItemTypeId As Long = Nothing, Optional ByVal Ean13 As String = Nothing, Optional ByVal Price As Decimal = Nothing, Optional ByVal Deleted As String = Nothing, Optional ByVal Sku2 As String = Nothing) As Long
         Dim query As IQueryable(Of VMT_ITEMS_VO1) = Context.VMT_ITEMS_VO1
         Dim resultQuery As IQueryable(Of VMT_ITEMS_VO1)
         Try
             ' This filter must stay identical to the one in GetByFilter, or the counts will not
             ' match the pages.
-            query = query.Where(Function(o) o.MAI_OWNER_ID = OwnerId AndAlso (o.MAI_SKU.ToLower().Contains(Sku.ToLower()) Or (Sku Is Nothing)) AndAlso (o.MAI_SKU2.ToLower().Contains(Sku2.ToLower()) Or (Sku2 Is Nothing)) AndAlso (o.MAI_DESCRIPTION.ToLower().Contains(Description.ToLower()) Or (Description Is Nothing)) AndAlso (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = Nothing) AndAlso (o.MAI_PRICE = Price Or Price = Nothing))
+            query = query.Where(Function(o) o.MAI_OWNER_ID = OwnerId AndAlso (o.MAI_SKU.ToLower().Contains(Sku.ToLower()) Or (Sku Is Nothing)) AndAlso (o.MAI_SKU2.ToLower().Contains(Sku2.ToLower()) Or (Sku2 Is Nothing)) AndAlso (o.MAI_DESCRIPTION.ToLower().Contains(Description.ToLower()) Or (Description Is Nothing)) AndAlso (o.MAI_ITEMTYPE_ID = ItemTypeId Or ItemTypeId = Nothing) AndAlso (o.MAI_EAN13 = Ean13 Or Ean13 Is Nothing) AndAlso (o.MAI_PRICE = Price Or Price = Nothing) AndAlso (o.MAI_DELETED = Deleted Or Deleted Is Nothing))
             query = query.OrderBy(Function(o) o.MAI_SKU.ToLower()).ThenBy(Function(o) o.MAI_DESCRIPTION.ToLower())
             resultQuery = query.Select(Function(o) o)
             Return resultQuery.Count
@@ -120,11 +120,10 @@ Public Class TmtItemsDao
         Try
             query = query.Where(Function(o) o.MAI_OWNER_ID = OwnerId AndAlso o.MAI_ID = MaiId)
             resultQuery = query.Select(Function(o) o)
-            ' Gives Nothing when the id does not exist or belongs to another owner. An exception
-            ' also leaves the result as Nothing.
+            ' Gives Nothing when the id does not exist or belongs to another owner.
             resultRow = resultQuery.FirstOrDefault
         Catch ex As Exception
-
+            Throw
         End Try
 
         Return resultRow

@@ -15,12 +15,13 @@ Public Class VinInventoryLocationsDao
     ''' RackPositionOwnerId and RackPositonItemId are the owner and item a rack position is kept
     ''' for.
     ''' </summary>
-    Public Function GetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, SlotClassification As String, Lpn As String, Location As String, SectionId As Long, LaneId As Long, RackPositionCode As String, Column As Long, Height As Long, PairOdd As String, Depth As Long, State As String, RackPositionOwnerId As Long, RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
+    Public Function GetList(OwnerId As Long, DepotId As Long, Sku As String, Sku2 As String, Description As String, Ean13 As String, SlotClassification As String, Lpn As String, Location As String, SectionId As Long, LaneId As Long, RackPositionCode As String, Column As Long, Height As Long, PairOdd As String, Depth As Long, State As String, RackPositionOwnerId As Long, RackPositonItemId As Long) As List(Of VIN_INVENTORY_LOCATIONS_VO1)
         Try
             ' A blank box sends "": no filter, as Nothing.
             If Sku = "" Then Sku = Nothing
             If Sku2 = "" Then Sku2 = Nothing
             If Description = "" Then Description = Nothing
+            If Ean13 = "" Then Ean13 = Nothing
             If SlotClassification = "" Then SlotClassification = Nothing
             If Lpn = "" Then Lpn = Nothing
             If Location = "" Then Location = Nothing
@@ -32,6 +33,7 @@ Public Class VinInventoryLocationsDao
                                  (l.MAI_SKU = Sku Or Sku Is Nothing) And
                                  (l.MAI_SKU2 = Sku2 Or Sku2 Is Nothing) And
                                  (l.MAI_DESCRIPTION.Contains(Description) Or Description Is Nothing) And
+                                 (l.MAI_EAN13 = Ean13 Or Ean13 Is Nothing) And
                                  (l.MAI_SLOTTING_CLASSIFICATION = SlotClassification Or SlotClassification Is Nothing) And
                                  (l.LPN_CODE = Lpn Or Lpn Is Nothing) And
                                  (l.LPN_LOCATION.Contains(Location) Or Location Is Nothing) And

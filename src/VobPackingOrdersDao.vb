@@ -1,4 +1,5 @@
 Imports System.Data.Entity
+Imports System.Globalization
 ''' <summary>
 ''' Reads packing-order report rows through the given ContextReports; every query is limited to one
 ''' owner and depot.
@@ -43,8 +44,8 @@ Public Class VobPackingOrdersDao
 
                 ' TRUNC drops the time of day, so both ends of the range include whole days.
                 sql = sql & "   AND (TRUNC(OBO_INTERFACE_DATE) >= TO_DATE(':INT_DATE1', 'DD-MM-YYYY') AND TRUNC(OBO_INTERFACE_DATE)<=TO_DATE(':INT_DATE2', 'DD-MM-YYYY')) "
-                sql = sql.Replace(":INT_DATE1", BeginInterfaceDate)
-                sql = sql.Replace(":INT_DATE2", EndInterfaceDate)
+                sql = sql.Replace(":INT_DATE1", BeginInterfaceDate.ToString("dd-MM-yyyy", CultureInfo.InvariantCulture))
+                sql = sql.Replace(":INT_DATE2", EndInterfaceDate.ToString("dd-MM-yyyy", CultureInfo.InvariantCulture))
 
             End If
             If OutboundOrderId <> 0 Then
@@ -80,17 +81,18 @@ Public Class VobPackingOrdersDao
 
             If FilterDate Then
                 sql = sql & "   AND (TRUNC(LPN_CLOSING_DATE) >= TO_DATE(':LPN_DATE1', 'DD-MM-YYYY') AND TRUNC(LPN_CLOSING_DATE)<=TO_DATE(':LPN_DATE2', 'DD-MM-YYYY')) "
-                sql = sql.Replace(":LPN_DATE1", DateCloseBegin)
-                sql = sql.Replace(":LPN_DATE2", DateCloseEnd)
+                sql = sql.Replace(":LPN_DATE1", DateCloseBegin.ToString("dd-MM-yyyy", CultureInfo.InvariantCulture))
+                sql = sql.Replace(":LPN_DATE2", DateCloseEnd.ToString("dd-MM-yyyy", CultureInfo.InvariantCulture))
             End If
 
             ' This closes the subquery opened above, so it must be appended after every filter.
             sql = sql & "GROUP BY LPN_CODE)"
 
             ' COUNT(*) always returns one row, so a single MoveNext is enough.
-            Dim o = Context.Database.SqlQuery(Of Long)(sql, parameters.ToArray).GetEnumerator
-            o.MoveNext()
-            Return o.Current
+            Using o = Context.Database.SqlQuery(Of Long)(sql, parameters.ToArray).GetEnumerator
+                o.MoveNext()
+                Return o.Current
+            End Using
 
         Catch ex As Exception
             Throw ex

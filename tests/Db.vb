@@ -32,4 +32,17 @@ Public Module Db
         Next
     End Sub
 
+    ''' <summary>
+    ''' Runs Body while Table is out of reach, so that the program's queries on it fail as on a
+    ''' failing database.
+    ''' </summary>
+    Public Sub Without(Table As String, Body As Action)
+        Exec("RENAME TABLE " & Table & " TO " & Table & "_OFF")
+        Try
+            Body()
+        Finally
+            Exec("RENAME TABLE " & Table & "_OFF TO " & Table)
+        End Try
+    End Sub
+
 End Module

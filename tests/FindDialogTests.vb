@@ -10,8 +10,8 @@ Public Class FindDialogTests
     <Fact>
     Public Sub ItemsFilterSortPageAndSelectForTheGivenOwner()
         ' Owner 905 has 55 items; the context's owner is another one.
-        Db.Rows("VMT_ITEMS_VO1", "MAI_ID, MAI_OWNER_ID, MAI_SKU, MAI_DESCRIPTION, MAI_ITEMTYPE_ID, MAI_PRICE, MAI_STATE",
-                Enumerable.Range(1, 55).Select(Function(i) New Object() {90500 + i, 905, "S" & i.ToString("00"), "PRODUCTO " & i, 9051, 0D, "A"}).ToArray)
+        Db.Rows("VMT_ITEMS_VO1", "MAI_ID, MAI_OWNER_ID, MAI_SKU, MAI_DESCRIPTION, MAI_ITEMTYPE_ID, MAI_PRICE, MAI_DELETED, MAI_STATE",
+                Enumerable.Range(1, 55).Select(Function(i) New Object() {90500 + i, 905, "S" & i.ToString("00"), "PRODUCTO " & i, 9051, 0D, "N", "A"}).ToArray)
         Db.Rows("TMT_ITEM_TYPES", "ITT_ID, ITT_DESCRIPTION, ITT_OWNER_ID, ITT_CREATED_ON, ITT_MODIFIED_ON, ITT_VERSION, ITT_DELETED, ITT_STATE", {9051, "TIPO 905", 905, ReportRows.Day, ReportRows.Day, 1, "N", "A"})
         Dim picked As VMT_ITEMS_VO1 = Nothing
         Ui.Run(Sub()
@@ -65,6 +65,11 @@ Public Class FindDialogTests
                            Ui.OnModal(Of Form)(Sub() Ui.Click(f, "BtnSelect"), Sub(alert) alert.Close())
                            Assert.True(f.Visible)
                            Ui.Find(Of ComboBox)(f, "CmbCountry").SelectedValue = 903L
+                           ' A click on a header sorts the rows by that column.
+                           Ui.Find(Of TextBox)(f, "TxtName").Text = "ciudad 903"
+                           Ui.Click(f, "BtnSearch")
+                           Ui.ClickHeader(grid, "CIT_NAME")
+                           Assert.Equal({"CIUDAD 903 CUATRO", "CIUDAD 903 DOS", "CIUDAD 903 UNO"}, Ui.Column(grid, "CIT_NAME"))
                            Assert.Equal({"DEPTO A", "DEPTO B"}, Ui.Find(Of ComboBox)(f, "CmbDepartment").Items.Cast(Of TMT_DEPARTMENTS_VL).Skip(1).Select(Function(d) d.DEP_NAME))
                            Ui.Find(Of ComboBox)(f, "CmbDepartment").SelectedValue = 9031L
                            Assert.Equal({"CIUDAD 903 DOS", "CIUDAD 903 UNO"}, Ui.Find(Of ComboBox)(f, "CmbCity").Items.Cast(Of TMT_CITIES_VL).Skip(1).Select(Function(c) c.CIT_NAME))
@@ -88,6 +93,8 @@ Public Class FindDialogTests
                        Sub() picked = frm.ShowDialog(),
                        Sub(f)
                            Dim grid = Ui.Find(Of DataGridView)(f, "DataGridView1")
+                           ' Nothing to refresh before a search.
+                           Assert.False(Ui.Find(Of Button)(f, "BtnRefresh").Enabled)
                            Ui.WaitFor(Function() Ui.Find(Of Button)(f, "BtnSearch").Enabled)
                            Ui.Find(Of TextBox)(f, "TxtName").Text = "cliente 903"
                            Ui.Click(f, "BtnSearch")

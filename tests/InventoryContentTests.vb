@@ -64,6 +64,15 @@ Public Class InventoryContentTests
         Assert.Equal(2L, Service.TobPackingGetTotalCasesVo1(902, 902, FilterDate:=True, DateCloseBegin:=day, DateCloseEnd:=day))
         Assert.Equal(1L, Service.TobPackingGetTotalCasesVo1(902, 902, FilterDate:=True, DateCloseBegin:=day.AddDays(-41), DateCloseEnd:=day.AddDays(-1)))
         Assert.Equal(3L, Service.TobPackingGetTotalCasesVo1(902, 902, FilterDateInterace:=True, BeginInterfaceDate:=day, EndInterfaceDate:=day))
+        ' A month-first culture takes the same days.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Assert.Equal(2L, Service.TobPackingGetTotalCasesVo1(902, 902, FilterDate:=True, DateCloseBegin:=day, DateCloseEnd:=day))
+            Assert.Equal(3L, Service.TobPackingGetTotalCasesVo1(902, 902, FilterDateInterace:=True, BeginInterfaceDate:=day, EndInterfaceDate:=day))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
 End Class

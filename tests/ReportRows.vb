@@ -10,16 +10,16 @@ Public Module ReportRows
         If Done Then Return
         Db.Rows("TMT_ITEM_TYPES", "ITT_ID, ITT_CODE, ITT_DESCRIPTION, ITT_OWNER_ID, ITT_CREATED_ON, ITT_MODIFIED_ON, ITT_VERSION, ITT_DELETED, ITT_STATE",
                 {9031, "T1", "TIPO UNO", 903, Day, Day, 1, "N", "A"}, {9032, "T2", "TIPO BORRADO", 903, Day, Day, 1, "S", "A"})
-        Db.Rows("VMT_ITEMS_VO1", "MAI_ID, MAI_OWNER_ID, MAI_SKU, MAI_SKU2, MAI_DESCRIPTION, MAI_ITEMTYPE_ID, ITT_DESCRIPTION, MAI_PRICE, MAI_STATE",
-                {9031, 903, "A-01", "X1", "Arroz blanco", 9031, "TIPO UNO", 2D, "A"}, {9032, 903, "B-02", "X2", "Azúcar", 9031, "TIPO UNO", 0D, "A"},
-                {9033, 903, "C-03", "X3", "Arroz integral", 9033, "OTRO", 0D, "A"})
+        Db.Rows("VMT_ITEMS_VO1", "MAI_ID, MAI_OWNER_ID, MAI_SKU, MAI_SKU2, MAI_DESCRIPTION, MAI_EAN13, MAI_ITEMTYPE_ID, ITT_DESCRIPTION, MAI_PRICE, MAI_DELETED, MAI_STATE",
+                {9031, 903, "A-01", "X1", "Arroz blanco", "7700000009031", 9031, "TIPO UNO", 2D, "N", "A"}, {9032, 903, "B-02", "X2", "Azúcar", "7700000009032", 9031, "TIPO UNO", 0D, "N", "A"},
+                {9033, 903, "C-03", "X3", "Arroz integral", Nothing, 9033, "OTRO", 0D, "N", "A"})
         Db.Rows("VIN_INVENTORY_ITEMS_VO1", "MAI_ID, LPN_OWNER_ID, LPN_DEPOT_ID, MAI_SKU, MAI_SKU2, MAI_DESCRIPTION, MAI_SLOTTING_CLASSIFICATION, LPI_QTY, LPI_QTY_BOOKING, LPI_QTY_AVAILABLE",
                 {9031, 903, 903, "A-01", "X1", "Arroz blanco", "A", 10, 2, 8}, {9032, 903, 903, "B-02", "X2", "Azúcar", "B", 5, 0, 5},
                 {9033, 903, 903, "C-03", "X3", "Arroz integral", "A", 7, 0, 7}, {9034, 903, 904, "A-01", "X1", "Arroz blanco", "A", 1, 0, 1})
-        Db.Rows("VIN_INVENTORY_LOCATIONS_VO1", "LPI_ID, LPN_OWNER_ID, LPN_DEPOT_ID, MAI_ID, MAI_SKU, MAI_DESCRIPTION, LPN_CODE, LPN_LOCATION, SEC_ID, LAN_ID, RCP_CODE, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH, RCP_STATE, RCP_OWNER_ID, RCP_ITEM_ID, LPI_QTY, LPI_QTY_BOOKING, LPI_QTY_LPN_BOOKING, LPI_QTY_ITEM_BOOKING, LPI_QTY_AVAILABLE",
-                {9031, 903, 903, 9031, "A-01", "Arroz blanco", "L1", "R1-1-1", 9031, 9031, "R1-1-1", 1, 1, 1, "DO", 2, 3, 4, 0, 0, 0, 4},
-                {9032, 903, 903, 9031, "A-01", "Arroz blanco", "L2", "R1-2-1", 9031, 9032, "R1-2-1", 2, 1, 1, "RE", 0, 0, 6, 0, 0, 0, 6},
-                {9033, 903, 903, 9032, "B-02", "Azúcar", "L3", "MUELLE", 0, 0, Nothing, 0, 0, 0, Nothing, 0, 0, 5, 0, 0, 0, 5})
+        Db.Rows("VIN_INVENTORY_LOCATIONS_VO1", "LPI_ID, LPN_OWNER_ID, LPN_DEPOT_ID, MAI_ID, MAI_SKU, MAI_DESCRIPTION, MAI_EAN13, LPN_CODE, LPN_LOCATION, SEC_ID, LAN_ID, RCP_CODE, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH, RCP_STATE, RCP_OWNER_ID, RCP_ITEM_ID, LPI_QTY, LPI_QTY_BOOKING, LPI_QTY_LPN_BOOKING, LPI_QTY_ITEM_BOOKING, LPI_QTY_AVAILABLE",
+                {9031, 903, 903, 9031, "A-01", "Arroz blanco", "7700000009031", "L1", "R1-1-1", 9031, 9031, "R1-1-1", 1, 1, 1, "DO", 2, 3, 4, 0, 0, 0, 4},
+                {9032, 903, 903, 9031, "A-01", "Arroz blanco", "7700000009031", "L2", "R1-2-1", 9031, 9032, "R1-2-1", 2, 1, 1, "RE", 0, 0, 6, 0, 0, 0, 6},
+                {9033, 903, 903, 9032, "B-02", "Azúcar", "7700000009032", "L3", "MUELLE", 0, 0, Nothing, 0, 0, 0, Nothing, 0, 0, 5, 0, 0, 0, 5})
         Db.Rows("VLY_RACK_POSITIONS_VO2", "RCP_ID, RCP_DEPOT_ID, RCP_OWNER_ID, RCP_ITEM_ID, SEC_ID, LAN_ID, RCP_CODE, RCP_COLUMN, RCP_HEIGHT, RCP_DEPTH, RCP_STATE, RLS_NAME, QTY_LPNS, LPNS, QTY_SKUS, SKUS, QTY_LPNITEM",
                 {9031, 903, 2, 3, 9031, 9031, "R1-1-1", 1, 1, 1, "DO", "OCUPADA", 1, "L1", 1, "A-01", 4},
                 {9032, 903, 0, 0, 9031, 9032, "R1-2-1", 2, 1, 1, "RE", "RESERVADA", 1, "L2", 1, "A-01", 6},

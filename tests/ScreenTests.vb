@@ -51,6 +51,11 @@ Public Class ScreenTests
     Public Sub InventoryLocationsFilterByRackOwnerItemLaneAndState()
         Ui.Run(Sub()
                    Dim frm = Ui.Open(New InventoryLocationsForm(Ctx))
+                   Ui.Find(Of TextBox)(frm, "TxtEan13").Text = "7700000009032"
+                   Ui.Click(frm, "BtnSearch")
+                   Assert.Contains("| L3 |", Ui.Report(frm))
+                   Assert.DoesNotContain("| L1 |", Ui.Report(frm))
+                   Ui.Find(Of TextBox)(frm, "TxtEan13").Text = ""
                    Ui.Find(Of TabControl)(frm, "TabControl1").SelectedIndex = 1
                    Ui.OnModal(Of FindTmtOwnerForm)(Sub() Ui.Click(frm, "BtnOwners"), Sub(f)
                                                                                      Ui.Find(Of TextBox)(f, "TxtName").Text = "textiles"
@@ -103,6 +108,37 @@ Public Class ScreenTests
                    Ui.OnModal(Of Form)(Sub() Ui.Click(frm, "BtnSearch"), Sub(box) box.Close())
                    Assert.True(frm.Visible)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedListLoadIsToldAndTheFindDialogsKeepSearchOff()
+        Ui.Run(Sub()
+                   Db.Without("TLY_SECTIONS", Sub()
+                                                  ShowAndCloseTheError(New InventoryLocationsForm(Ctx))
+                                                  ShowAndCloseTheError(New RackPositionsForm(Ctx))
+                                              End Sub)
+                   Dim cities As New FindTmtCitiesForm(Ctx), items As New FindTmtItemsForm(Ctx, Ctx.Owner)
+                   Db.Without("TMT_COUNTRIES", Sub() ShowAndCloseTheError(cities))
+                   Db.Without("TMT_ITEM_TYPES", Sub() ShowAndCloseTheError(items))
+                   For Each box In {Ui.Find(Of TextBox)(cities, "TxtName"), Ui.Find(Of TextBox)(items, "TxtSku")}
+                       Assert.False(Ui.Find(Of Button)(box.FindForm, "BtnSearch").Enabled)
+                       ' Nor does Enter search.
+                       Ui.PressEnter(box)
+                   Next
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Shows a screen whose lists fail to load, and closes the error message that it shows.
+    ''' </summary>
+    Private Shared Sub ShowAndCloseTheError(Screen As Form)
+        Screen.Show()
+        Dim told As Boolean
+        Ui.OnModal(Of Form)(Sub() Ui.WaitFor(Function() told, "the error message"), Sub(box)
+                                                                                       Assert.Equal("Error", box.Text)
+                                                                                       told = True
+                                                                                       box.Close()
+                                                                                   End Sub)
     End Sub
 
     <Fact>

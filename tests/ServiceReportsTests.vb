@@ -59,6 +59,9 @@ Public Class ServiceReportsTests
         ' Text matches any part, ignoring case; the type filters too.
         Assert.Equal({"A-01", "C-03"}, Service.TmtItemsGetByFilter(903, 0, 50, "MAI_SKU Ascending", "", "arroz", 0, Nothing, 0D, "N", Nothing).Select(Function(i) i.MAI_SKU))
         Assert.Equal(2L, Service.TmtItemsGetCountByFilter(903, "", "", 9031, Nothing, 0D, "N", Nothing))
+        ' The EAN13 must match.
+        Assert.Equal({"B-02"}, Service.TmtItemsGetByFilter(903, 0, 50, "MAI_SKU Ascending", "", "", 0, "7700000009032", 0D, "N", Nothing).Select(Function(i) i.MAI_SKU))
+        Assert.Equal(1L, Service.TmtItemsGetCountByFilter(903, "", "", 0, "7700000009032", 0D, "N", Nothing))
         Assert.Equal("B-02", Reports.VmtItemsGetById(903, 9032).MAI_SKU)
         Assert.Null(Reports.VmtItemsGetById(904, 9032))
     End Sub
@@ -74,7 +77,7 @@ Public Class ServiceReportsTests
     <Fact>
     Public Sub InventoryLocationsFilterByRackPositionAndItem()
         Dim codes = Function(section As Long, lane As Long, pairOdd As String, state As String, rackOwner As Long, location As String) _
-            Service.VinInventoryLocationsGetList(903, 903, "", "", "", "", "", location, section, lane, "", 0, 0, pairOdd, 0, state, rackOwner, 0).Select(Function(l) l.LPN_CODE)
+            Service.VinInventoryLocationsGetList(903, 903, "", "", "", "", "", "", location, section, lane, "", 0, 0, pairOdd, 0, state, rackOwner, 0).Select(Function(l) l.LPN_CODE)
         Assert.Equal({"L1", "L2", "L3"}, codes(0, 0, "", "", 0, ""))
         Assert.Equal({"L2"}, codes(9031, 0, "P", "", 0, ""))
         Assert.Equal({"L1"}, codes(9031, 0, "I", "", 0, ""))
@@ -193,6 +196,12 @@ Public Class ServiceReportsTests
         Assert.Equal({1L, 2L}, Reports.TmtOwnersFind(903).Select(Function(o) o.OWN_ID))
         Assert.Equal({2L}, Reports.TmtOwnersFind(903, "", "textiles", "").Select(Function(o) o.OWN_ID))
         Assert.Equal({1L}, Reports.TmtOwnersFind(0, "900123", Nothing, "A").Select(Function(o) o.OWN_ID))
+    End Sub
+
+    <Fact>
+    Public Sub AFailedQueryReachesTheCaller()
+        Db.Without("VIN_OUTBOUND_ORDERS_BK_VO1", Sub() Assert.ThrowsAny(Of Exception)(Function() Reports.VinOutboundOrderBkVo1GetByFilter(903, 903)))
+        Db.Without("TMT_DEPARTMENTS", Sub() Assert.ThrowsAny(Of Exception)(Function() Service.TmtDepartmentsGetByCountry(903)))
     End Sub
 
 End Class

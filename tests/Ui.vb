@@ -132,6 +132,13 @@ Public Module Ui
     End Sub
 
     ''' <summary>
+    ''' The Enter key released in a box, as after typing in it.
+    ''' </summary>
+    Public Sub PressEnter(Box As Control)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ''' <summary>
     ''' Picks a grid row as a user does, by its first visible cell.
     ''' </summary>
     Public Sub SelectRow(Grid As DataGridView, Row As Integer)
