@@ -1,4 +1,4 @@
-' Part of the Oracle stand-in (stubs/), registered in App.config: the given SQL binds parameters
+' Part of the Oracle stand-in (stubs/), registered in App.config: the program's SQL binds parameters
 ' Oracle style (:NAME), but MySql.Data only knows @NAME. Before each command runs, this turns
 ' :NAME into @NAME for each parameter the command carries, whole names only (:OBO_ORDER leaves
 ' :OBO_ORDERX alone); a parameter named ":NAME" is renamed NAME. It binds an empty text as NULL,

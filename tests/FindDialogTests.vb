@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 4: the find dialogs, opened as the screens open them, return what the user picked.
+''' The find dialogs, opened as the screens open them, return what the user picked.
 ''' </summary>
 Public Class FindDialogTests
 

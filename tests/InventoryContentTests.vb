@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 2: the given SQL of VinLpnInventoryDao and VobPackingOrdersDao on the stand-in, through
+''' The SQL of VinLpnInventoryDao and VobPackingOrdersDao on the stand-in, through
 ''' ServiceReports as the program calls it. Owner and depot 902 hold only these rows.
 ''' </summary>
 Public Class InventoryContentTests

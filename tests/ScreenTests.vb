@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Issue 5: each report screen, opened with a SecurityContext, shows its report for the filters
+''' Each report screen, opened with a SecurityContext, shows its report for the filters
 ''' given (ReportRows: owner and depot 903).
 ''' </summary>
 Public Class ScreenTests

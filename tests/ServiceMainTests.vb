@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 2: the start's data from the stand-in's sample rows, and the owner copy.
+''' The start's data from the stand-in's sample rows, and the owner copy.
 ''' </summary>
 Public Class ServiceMainTests
 

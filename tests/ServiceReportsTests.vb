@@ -1,7 +1,7 @@
 Imports System.Collections
 
 ''' <summary>
-''' Issue 3: the public calls of ServiceReports as the screens make them, on ReportRows (owner and
+''' The public calls of ServiceReports as the screens make them, on ReportRows (owner and
 ''' depot 903), and the rules they rest on.
 ''' </summary>
 Public Class ServiceReportsTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6: the main window, on the stand-in's sample rows, hands the chosen depot and owner to the
+''' The main window, on the stand-in's sample rows, hands the chosen depot and owner to the
 ''' screens it opens.
 ''' </summary>
 Public Class StartTests

@@ -1,4 +1,4 @@
--- DalvaTro database schema: the tables and views that ContextReports and the given SQL read.
+-- DalvaTro database schema: the tables and views that ContextReports and the DAOs' SQL read.
 
 CREATE TABLE VIN_LPN_MATERIAL_TRANSACT_VO1 (
   MTR_ID BIGINT NOT NULL,
