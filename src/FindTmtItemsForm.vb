@@ -4,7 +4,7 @@ Public Class FindTmtItemsForm
 
     Private ctx As SWSecure.SecurityContext
     Private o As VMT_ITEMS_VO1
-    Private Owner As TMT_OWNERS
+    Private oOwner As TMT_OWNERS
     Private ServiceReports As IServiceReports = New ServiceReports()
     Private WithEvents BackgroundWorker1 As New System.ComponentModel.BackgroundWorker
     Private ItemTypes As List(Of TMT_ITEM_TYPES_VL)
@@ -29,9 +29,9 @@ Public Class FindTmtItemsForm
     Public Sub New(ByRef _ctx As SWSecure.SecurityContext, ByRef _Owner As TMT_OWNERS)
         InitializeComponent()
         ctx = _ctx
-        Owner = _Owner
-        ' Owner must be assigned before this call, because the owner label text is built from
-        ' Owner.OWN_NAME.
+        oOwner = _Owner
+        ' oOwner must be assigned before this call, because the owner label text is built from
+        ' oOwner.OWN_NAME.
         SetResources()
     End Sub
 
@@ -40,7 +40,7 @@ Public Class FindTmtItemsForm
         Using rm As New Resources.ResXResourceSet(My.Resources.langFile)
             Me.Text = rm.GetString("TmtItemsNameFrm")
             LblTitle.Text = rm.GetString("TmtItemsFindLbl")
-            LblOwnerName.Text = "(" & Owner.OWN_NAME & ")"
+            LblOwnerName.Text = "(" & oOwner.OWN_NAME & ")"
             BtnSearch.Text = rm.GetString("AppSearchBtn")
             BtnSelect.Text = rm.GetString("AppSelectBtn")
             BtnCancel.Text = rm.GetString("AppCancelBtn")
@@ -80,11 +80,11 @@ Public Class FindTmtItemsForm
                 Command &= " " & SortOrder.Descending.ToString
             End If
 
-            DataGridView1.DataSource = Me.ServiceReports.TmtItemsGetByFilter(Owner.OWN_ID, CurrentIndex, Range, Command, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
+            DataGridView1.DataSource = Me.ServiceReports.TmtItemsGetByFilter(oOwner.OWN_ID, CurrentIndex, Range, Command, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
             ' Rebinding may rebuild the columns (it does under Mono), so they are styled again.
             ApplyCustomStyleDG1()
 
-            EstimatedRowCount = Me.ServiceReports.TmtItemsGetCountByFilter(Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
+            EstimatedRowCount = Me.ServiceReports.TmtItemsGetCountByFilter(oOwner.OWN_ID, TxtSku.Text, TxtDescription.Text, ITT_ID, Nothing, 0D, "N", Nothing)
             Using rm As New Resources.ResXResourceSet(My.Resources.langFile)
                 ' This shows the row count of the current page only. The total is in
                 ' EstimatedRowCount.
@@ -143,7 +143,7 @@ Public Class FindTmtItemsForm
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ItemTypes = Me.ServiceReports.TmtItemTypesGetCList(Owner.OWN_ID, Nothing)
+            ItemTypes = Me.ServiceReports.TmtItemTypesGetCList(oOwner.OWN_ID, Nothing)
         Catch ex As Exception
             ' The worker hands the failure to RunWorkerCompleted in e.Error, on the UI thread.
             Throw

@@ -20,7 +20,7 @@ Public Class InsurancesForm
 
     End Sub
 
-    Private Sub SeccionesForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub InsurancesForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ReportViewer1.RefreshReport()
         Catch ex As Exception

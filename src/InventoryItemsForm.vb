@@ -23,7 +23,7 @@ Public Class InventoryItemsForm
         SetResources()
     End Sub
 
-    Private Sub MaterialTransactionsForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub InventoryItemsForm_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' Renders the viewer once on load, before any search has set a report or data sources.
             Me.ReportViewer1.RefreshReport()

@@ -81,7 +81,7 @@ Public Class InventoryLocationsForm
             TxtSku.Focus()
         End Try
     End Sub
-    Private Sub MaterialTransactionsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub InventoryLocationsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' This renders the empty viewer before any search has run.
             ReportViewer1.RefreshReport()

@@ -31,7 +31,7 @@ Public Class InventorySkuViewForm
     ''' Handles the same Load event as InventorySkuViewForm_Load; this is the handler that builds
     ''' the parameters and data sources before the viewer renders.
     ''' </summary>
-    Private Sub QueryTibInboundOrdersForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InventorySkuViewForm_LoadReport(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ReportViewer1.RefreshReport()
             RefreshReport()

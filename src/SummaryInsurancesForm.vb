@@ -23,7 +23,7 @@ Public Class SummaryInsurancesForm
         ' Runs after InitializeComponent so the labels it writes to already exist.
         SetResources()
     End Sub
-    Private Sub SeccionesForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub SummaryInsurancesForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The built-in export menu is hidden so the PDF button added below is the only export
             ' path on the toolbar.
