@@ -7,8 +7,8 @@ Public Class FindTmtCitiesForm
     Private ctx As SecurityContext 'Context of Application
     Private ServiceReports As IServiceReports = New ServiceReports
     Public o As TMT_CITIES
-    Dim FlatLoad As Boolean
-    Dim FlatCountry As Boolean
+    Dim FlagLoad As Boolean
+    Dim FlagCountry As Boolean
     Dim State As String = Nothing
     Private WithEvents BackgroundWorker1 As New BackgroundWorker
     Public Sub New(ByRef _ctx As SecurityContext)
@@ -75,7 +75,7 @@ Public Class FindTmtCitiesForm
         End Try
     End Sub
     ''' <summary>
-    ''' Runs after the country query finishes. FlatLoad is still False while the combo is bound
+    ''' Runs after the country query finishes. FlagLoad is still False while the combo is bound
     ''' here, so the change events raised by binding only clear the lower lists and query no
     ''' departments. A failed query or binding is shown, and search stays disabled.
     ''' </summary>
@@ -104,7 +104,7 @@ Public Class FindTmtCitiesForm
             Me.Cursor = Cursors.Default
             CmbCountry.Focus()
             ' Set in Finally so country changes work even if binding or styling failed.
-            FlatLoad = True
+            FlagLoad = True
         End Try
     End Sub
     ''' <summary>
@@ -154,7 +154,7 @@ Public Class FindTmtCitiesForm
         End Try
     End Sub
     Private Sub LoadValuesForm()
-        FlatCountry = False
+        FlagCountry = False
         LblRange.Text = ""
     End Sub
     ''' <summary>
@@ -189,26 +189,26 @@ Public Class FindTmtCitiesForm
     End Sub
     Private Sub CmbCountry_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbCountry.SelectedValueChanged
         ' A selected value of "0" clears both lower lists instead of loading departments.
-        If FlatLoad AndAlso CmbCountry.SelectedValue <> "0" Then
+        If FlagLoad AndAlso CmbCountry.SelectedValue <> "0" Then
 
             CmbDepartment.DataSource = ServiceReports.TmtDepartmentsGetByCountry(CmbCountry.SelectedValue, State)
             CmbDepartment.DisplayMember = "DEP_NAME"
             CmbDepartment.ValueMember = "DEP_ID"
             CmbDepartment.SelectedIndex = 0
 
-            FlatCountry = True
+            FlagCountry = True
 
             ' Runs after the department list is bound, so cities loaded by the department event
             ' for the first entry are cleared. The city list fills only on a later department
             ' change.
             CleanList(2)
         Else
-            FlatCountry = False
+            FlagCountry = False
             CleanList(1)
         End If
     End Sub
     Private Sub CmbDepartment_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbDepartment.SelectedValueChanged
-        If FlatCountry AndAlso CmbDepartment.SelectedValue <> "0" Then
+        If FlagCountry AndAlso CmbDepartment.SelectedValue <> "0" Then
             CmbCity.DataSource = ServiceReports.TmtCitiesGetCList(CmbDepartment.SelectedValue,
                                                          Util.StateMaintenance.I.ToString)
             CmbCity.DisplayMember = "CIT_NAME"

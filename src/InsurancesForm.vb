@@ -77,12 +77,12 @@ Public Class InsurancesForm
             Dim rd As ReportDataSource = New ReportDataSource("DataSet1", data)
             ReportViewer1.LocalReport.DataSources.Add(rd)
 
-            Dim dtsecurityLevel As List(Of TMT_OWNERS) = New List(Of TMT_OWNERS)
-            dtsecurityLevel.Add(ctx.Owner)
+            Dim owners As List(Of TMT_OWNERS) = New List(Of TMT_OWNERS)
+            owners.Add(ctx.Owner)
             ' "DataSet2" must match the dataset name in the report and holds only the signed-in
             ' owner.
-            Dim rdSecurityLevel As ReportDataSource = New ReportDataSource("DataSet2", dtsecurityLevel)
-            ReportViewer1.LocalReport.DataSources.Add(rdSecurityLevel)
+            Dim rdOwner As ReportDataSource = New ReportDataSource("DataSet2", owners)
+            ReportViewer1.LocalReport.DataSources.Add(rdOwner)
 
             ReportViewer1.LocalReport.Refresh()
             ReportViewer1.RefreshReport()

@@ -8,7 +8,7 @@ Public Class InventoryLocationsForm
     Private ServiceReports As IServiceReports = New ServiceReports
     Private oOwner As TMT_OWNERS
     Private oItem As VMT_ITEMS_VO1
-    Private FlatLoad As Boolean
+    Private FlagLoad As Boolean
 
     Public Sub New(ByRef _ctx As SecurityContext)
         ' Llamada necesaria para el diseñador de Windows Forms.
@@ -71,7 +71,7 @@ Public Class InventoryLocationsForm
 
             ' Set only after all three combos are bound, so binding-time SelectedValueChanged
             ' events on CmbSection skip the lane lookup.
-            FlatLoad = True
+            FlagLoad = True
         Catch ex As Exception
             MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Finally
@@ -160,8 +160,8 @@ Public Class InventoryLocationsForm
 
                 ' The owner name is lower-cased and then title-cased into the {0} slot, so "NORTH
                 ' DEPOT" becomes "North Depot".
-                Dim Copyrigh As String = String.Format(resxSet.GetString("DefaultRdclCopyrightLbl"), CultureInfo.CurrentCulture.TextInfo.ToTitleCase(ctx.Owner.OWN_NAME.ToLowerInvariant))
-                propLbl.Add(New ReportParameter("CopyrightLbl", Copyrigh))
+                Dim Copyright As String = String.Format(resxSet.GetString("DefaultRdclCopyrightLbl"), CultureInfo.CurrentCulture.TextInfo.ToTitleCase(ctx.Owner.OWN_NAME.ToLowerInvariant))
+                propLbl.Add(New ReportParameter("CopyrightLbl", Copyright))
 
                 ' Parameter names must match those declared in InventoryLocations.rdlc. The report
                 ' path is set first so the parameters apply to that definition.
@@ -241,10 +241,10 @@ Public Class InventoryLocationsForm
         If e.KeyCode = Keys.Enter Then RefreshReport()
     End Sub
     Private Sub CmbSection_SelectedValueChanged(sender As Object, e As EventArgs) Handles CmbSection.SelectedValueChanged
-        ' FlatLoad is False while RunWorkerCompleted binds the combos, so the section selected
+        ' FlagLoad is False while RunWorkerCompleted binds the combos, so the section selected
         ' during that first binding takes the Else branch. Lanes then stay cleared and disabled
         ' until the user picks another section. A value of "0" also disables lanes.
-        If FlatLoad AndAlso CmbSection.SelectedValue <> "0" Then
+        If FlagLoad AndAlso CmbSection.SelectedValue <> "0" Then
             CmbLane.Enabled = True
             ' Lanes are fetched on the UI thread each time the section changes.
             CmbLane.DataSource = ServiceReports.TlyLanesGetCList(CmbSection.SelectedValue, Nothing)

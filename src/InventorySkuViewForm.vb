@@ -138,10 +138,10 @@ Public Class InventorySkuViewForm
         ReportViewer1.LocalReport.DataSources.Add(DataSet3)
 
         ' set 2 data
-        Dim ListOrderHeader As New List(Of VIN_INVENTORY_ITEMS_VO1)
+        Dim ListInventorySku As New List(Of VIN_INVENTORY_ITEMS_VO1)
         ' The selected item is passed the same way, as a one-row list.
-        ListOrderHeader.Add(InventorySkuVo1)
-        Dim DataSet4 As New Microsoft.Reporting.WinForms.ReportDataSource("DataSet4", ListOrderHeader)
+        ListInventorySku.Add(InventorySkuVo1)
+        Dim DataSet4 As New Microsoft.Reporting.WinForms.ReportDataSource("DataSet4", ListInventorySku)
         ReportViewer1.LocalReport.DataSources.Add(DataSet4)
 
         Me.ReportViewer1.LocalReport.Refresh()

@@ -5,7 +5,7 @@ Public Class OutboundTasksForm
     Public oCities As TMT_CITIES
 
     Dim oCustomer As VMT_CUSTOMERS_VO1
-    Private FlatLoad As Boolean
+    Private FlagLoad As Boolean
 
     Public Sub New(ByRef _ctx As SWSecure.SecurityContext)
 
@@ -54,7 +54,7 @@ Public Class OutboundTasksForm
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
-            FlatLoad = True
+            FlagLoad = True
         Catch ex As Exception
             Throw
         Finally
@@ -160,12 +160,12 @@ Public Class OutboundTasksForm
 
                 parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter(
                                "PageNumberLbl", lrm.GetString("DefaultRdclPageNumberLbl")))
-                Dim copyrighLbl = String.Format(lrm.GetString("DefaultRdclCopyrightLbl"),
+                Dim copyrightLbl = String.Format(lrm.GetString("DefaultRdclCopyrightLbl"),
                                                 Globalization.CultureInfo.CurrentCulture.TextInfo.
                                                 ToTitleCase(ctx.Owner.OWN_NAME.ToLowerInvariant()))
 
                 parameters.Add(New Microsoft.Reporting.WinForms.ReportParameter(
-                               "CopyrightLbl", copyrighLbl))
+                               "CopyrightLbl", copyrightLbl))
 
                 ' Parameters are checked against the report definition, so the embedded resource
                 ' must be set before this call.
@@ -247,13 +247,13 @@ Public Class OutboundTasksForm
             ReportViewer1.LocalReport.DataSources.Clear()
 
             'Set dataSources 1
-            Dim repSbD = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", VobOutboundTasksVo3ByFilter)
-            ReportViewer1.LocalReport.DataSources.Add(repSbD)
+            Dim repTasks = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", VobOutboundTasksVo3ByFilter)
+            ReportViewer1.LocalReport.DataSources.Add(repTasks)
 
             'Set dataSources 2
-            Dim lower As New List(Of SWSecure.TMT_OWNERS)
-            lower.Add(ctx.Owner)
-            Dim repOwner = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet2", lower)
+            Dim owners As New List(Of SWSecure.TMT_OWNERS)
+            owners.Add(ctx.Owner)
+            Dim repOwner = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet2", owners)
             ReportViewer1.LocalReport.DataSources.Add(repOwner)
 
             ReportViewer1.LocalReport.Refresh()
@@ -327,12 +327,12 @@ Public Class OutboundTasksForm
 
     Private Sub BtnCities_Click(sender As Object, e As EventArgs) Handles BtnCities.Click
         Try
-            Dim frmOwners = New FindTmtCitiesForm(ctx)
-            oCities = frmOwners.ShowDialog
+            Dim frmCities = New FindTmtCitiesForm(ctx)
+            oCities = frmCities.ShowDialog
 
             ' The label and clear button change only when the dialog returns a city and closes
             ' with OK. Otherwise the find button is shown again.
-            If oCities IsNot Nothing AndAlso frmOwners.DialogResult = Windows.Forms.DialogResult.OK Then
+            If oCities IsNot Nothing AndAlso frmCities.DialogResult = Windows.Forms.DialogResult.OK Then
                 LblCityValue.Text = oCities.CIT_NAME
                 ShowCharBtns(2)
             Else
@@ -340,7 +340,7 @@ Public Class OutboundTasksForm
 
             End If
             ' A closed modal dialog is only hidden; its window and controls go with Dispose.
-            frmOwners.Dispose()
+            frmCities.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(" " & ex.Message,

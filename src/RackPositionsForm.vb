@@ -21,7 +21,7 @@ Public Class RackPositionsForm
     ''' the lane combo instead of querying lanes. Lanes stay disabled until the user changes the
     ''' section.
     ''' </summary>
-    Private FlatLoad As Boolean
+    Private FlagLoad As Boolean
 
 
 #Region "Worker"
@@ -67,7 +67,7 @@ Public Class RackPositionsForm
             CmbSection.DisplayMember = "SEC_DESCRIPTION"
             CmbSection.ValueMember = "SEC_ID"
             ' On an empty section list this throws. The pair/odd combo is then left unbound and
-            ' FlatLoad stays False.
+            ' FlagLoad stays False.
             CmbSection.SelectedIndex = 0
 
             CmbPairOdd.DataSource = PairOddList.ToArray
@@ -75,8 +75,8 @@ Public Class RackPositionsForm
             CmbPairOdd.ValueMember = "CODE"
             CmbPairOdd.SelectedIndex = 0
 
-            ' Must stay after both combos are bound. See FlatLoad.
-            FlatLoad = True
+            ' Must stay after both combos are bound. See FlagLoad.
+            FlagLoad = True
 
         Catch ex As Exception
             MessageBox.Show("Error, " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -255,7 +255,7 @@ Public Class RackPositionsForm
             TlySections_SecDescription = Me.TxtDescription.Text
 
 
-            Dim FoundController As List(Of VLY_RACK_POSITIONS_VO2) =
+            Dim FoundPositions As List(Of VLY_RACK_POSITIONS_VO2) =
                ServiceReports.VlyRackPositionsVo2GetByFilter(ctx.Depot.DPT_ID,
                                                              skOwnerId,
                                                              skItemID,
@@ -279,7 +279,7 @@ Public Class RackPositionsForm
             ' Clearing first keeps repeated searches from adding a second source under the same
             ' dataset name.
             ReportViewer1.LocalReport.DataSources.Clear()
-            Dim datasource1 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", FoundController)
+            Dim datasource1 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet1", FoundPositions)
             ReportViewer1.LocalReport.DataSources.Add(datasource1)
 
             ' DataSet2 is a one-row list holding the session owner, not the owner picked as a
@@ -293,13 +293,13 @@ Public Class RackPositionsForm
 
             ' Totals per state use only depot, owner, item and section. The lane, column, height,
             ' depth, text and state filters do not narrow them.
-            Dim FoundController3 As List(Of VLY_RACK_POSITIONS_VO3) =
+            Dim FoundTotalsByState As List(Of VLY_RACK_POSITIONS_VO3) =
                ServiceReports.VlyRackPositionsVo2GetTotalByState(ctx.Depot.DPT_ID,
                                                              skOwnerId,
                                                              skItemID,
                                                              skSecId)
 
-            Dim datasource3 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet3", FoundController3)
+            Dim datasource3 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource("DataSet3", FoundTotalsByState)
             ReportViewer1.LocalReport.DataSources.Add(datasource3)
 
             ReportViewer1.LocalReport.Refresh()
@@ -322,7 +322,7 @@ Public Class RackPositionsForm
 
         ' Lanes are fetched synchronously on the UI thread for each section change. Section "0"
         ' means no section, so lanes are emptied and locked.
-        If FlatLoad AndAlso CmbSection.SelectedValue <> "0" Then
+        If FlagLoad AndAlso CmbSection.SelectedValue <> "0" Then
             CmbLane.Enabled = True
             CmbLane.DataSource = ServiceReports.TlyLanesGetCList(CLng(CmbSection.SelectedValue), Nothing)
             CmbLane.DisplayMember = "LAN_DESCRIPTION"

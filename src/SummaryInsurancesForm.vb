@@ -63,7 +63,7 @@ Public Class SummaryInsurancesForm
 
             ' DateTimePicker values carry the time of day. Rebuilding from year, month and day
             ' keeps the date and sets the time to midnight.
-            Dim starDate As DateTime = New DateTime(Me.DtpStartDate.Value.Year, Me.DtpStartDate.Value.Month, Me.DtpStartDate.Value.Day)
+            Dim startDate As DateTime = New DateTime(Me.DtpStartDate.Value.Year, Me.DtpStartDate.Value.Month, Me.DtpStartDate.Value.Day)
             Dim endDate As DateTime = New DateTime(Me.DtpEndDate.Value.Year, Me.DtpEndDate.Value.Month, Me.DtpEndDate.Value.Day)
 
             Using rs = New Resources.ResXResourceSet(My.Resources.langFile)
@@ -72,7 +72,7 @@ Public Class SummaryInsurancesForm
                 reportParameters.Add(New ReportParameter("TitleLbl", rs.GetString("SummaryInsurancesTitleLbl")))
                 reportParameters.Add(New ReportParameter("DptNameLbl", ctx.Depot.DPT_NAME))
                 reportParameters.Add(New ReportParameter("OwnNameLbl", ctx.Owner.OWN_NAME))
-                reportParameters.Add(New ReportParameter("SmiStartDateLblValue", starDate.ToShortDateString))
+                reportParameters.Add(New ReportParameter("SmiStartDateLblValue", startDate.ToShortDateString))
                 reportParameters.Add(New ReportParameter("SmiEndDateLblValue", endDate.ToShortDateString))
 
                 reportParameters.Add(New ReportParameter("PageNumberLbl", rs.GetString("DefaultRdclPageNumberLbl")))
@@ -88,11 +88,11 @@ Public Class SummaryInsurancesForm
 
             End Using
 
-            Dim _sps As List(Of TIN_SUMMARY_INSURANCES) = ServiceReports.TinSummaryInsurancesGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, starDate, endDate)
+            Dim summaryInsurances As List(Of TIN_SUMMARY_INSURANCES) = ServiceReports.TinSummaryInsurancesGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, startDate, endDate)
             ' The designer already added an empty "DataSet1" source. Clearing first keeps each
             ' dataset name registered only once per search.
             ReportViewer1.LocalReport.DataSources.Clear()
-            Dim reportDataSource1 As New ReportDataSource("DataSet1", _sps)
+            Dim reportDataSource1 As New ReportDataSource("DataSet1", summaryInsurances)
             ReportViewer1.LocalReport.DataSources.Add(reportDataSource1)
 
             ' DataSet2 always holds exactly one row, the signed-in owner.
