@@ -133,9 +133,8 @@ Public Class InventoryItemsForm
 
     Private Sub TxtSku_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtSku2.KeyUp, TxtSku.KeyUp,
         TxtDescription.KeyUp, TxtClassification.KeyUp
-        ' KeyValue 13 is Enter, so pressing Enter in any of the four filter boxes runs the same
-        ' search as the button.
-        If e.KeyValue = 13 Then
+        ' Pressing Enter in any of the four filter boxes runs the same search as the button.
+        If e.KeyValue = Keys.Enter Then
             RefreshReport()
         End If
     End Sub
