@@ -33,7 +33,7 @@ Public Class SummaryInsurancesForm
             ' error.
             Dim ts As ToolStrip = DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip)
             Dim exportBtn As New ToolStripButton("Export PDF", Nothing, Sub() ExportPDF(), "newExport")
-            DirectCast(ReportViewer1.Controls.Find("toolStrip1", True)(0), ToolStrip).Items.Add(exportBtn)
+            ts.Items.Add(exportBtn)
             Me.ReportViewer1.RefreshReport()
         Catch ex As Exception
             MessageBox.Show("Error; " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
