@@ -1,5 +1,3 @@
-Imports DalvaTro.Helper
-Imports DalvaTro.ViewModel
 Imports System.Linq.Expressions
 
 ''' <summary>
